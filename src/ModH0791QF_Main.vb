@@ -16,6 +16,7 @@ Module ModH0791QF_Main
     Public Const C_ＰＤＦ As Integer = 7, C_ＣＳＶ As Integer = 8
     Public Const C_確認 As Integer = 9, C_読込 As Integer = 10, C_検索 As Integer = 11, C_実行 As Integer = 12, C_担当 As Integer = 13
     Public Const C_変更 As Integer = 21, C_設定 As Integer = 17
+    Public Const C_F確定 As Integer = 12
 
     Public gobjReadFD As OpenFileDialog
     Public gobjWriteFD As SaveFileDialog
@@ -341,11 +342,11 @@ Module ModH0791QF_Main
         ' An empty or missing folder path makes GetFiles throw before any file is touched.
         For Each filePath In System.IO.Directory.GetFiles(filenameDir, filename & "_*.csv")
 
-            ' Stripping needs a folder with no trailing backslash: for folder D and prefix OK,
-            ' "D\OK_yyyyMMdd.csv" reduces to "yyyyMMdd". With a trailing backslash, "\OK_" no
+            ' Stripping needs a folder with no trailing separator: for folder D and prefix OK,
+            ' "D\OK_yyyyMMdd.csv" reduces to "yyyyMMdd". With a trailing separator, "\OK_" no
             ' longer matches and the conversion fails. Replace is also case-sensitive, so the
             ' prefix must match the case of the names GetFiles returns.
-            strFileNm = Replace(Replace(Replace(filePath, filenameDir, ""), "\" & filename & "_", ""), ".csv", "")
+            strFileNm = Replace(Replace(Replace(filePath, filenameDir, ""), IO.Path.DirectorySeparatorChar & filename & "_", ""), ".csv", "")
             ' yyyyMMdd numbers sort in date order, so a plain integer comparison is a date
             ' comparison.
             If strFileNm < intDate Then

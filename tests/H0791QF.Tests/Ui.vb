@@ -1,0 +1,128 @@
+Imports System.Reflection
+Imports Oracle.DataAccess.Client
+
+''' <summary>
+''' Drives the program as a user would: starts the main screen on fresh globals, presses its keys and
+''' answers, in order, the modal windows that a step opens.
+''' </summary>
+Friend Module Ui
+    Friend ReadOnly Work As String = "/tmp/H0791QF"
+    ''' <summary>Title and text of each modal window met.</summary>
+    Friend ReadOnly Seen As New List(Of String)
+    Private ReadOnly mAnswers As New Queue(Of Action(Of Form))
+    Private ReadOnly mHandled As New HashSet(Of Form)
+    Private mTimer As Timer
+
+    ''' <summary>Queues the answers to the next modal windows; one not answered is closed with OK.</summary>
+    Friend Sub Answer(ParamArray answers() As Action(Of Form))
+        For Each a In answers
+            mAnswers.Enqueue(a)
+        Next
+        If mTimer Is Nothing Then
+            mTimer = New Timer With {.Interval = 150}
+            AddHandler mTimer.Tick, AddressOf subTick
+            mTimer.Start()
+        End If
+    End Sub
+
+    Private Sub subTick(sender As Object, e As EventArgs)
+        Dim frm As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Modal AndAlso f.Visible AndAlso Not mHandled.Contains(f))
+        If frm Is Nothing Then Exit Sub
+        mHandled.Add(frm)
+        Dim fld As FieldInfo = frm.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+        Seen.Add(frm.Text & If(fld Is Nothing, "", ":" & fld.GetValue(frm)))
+        If mAnswers.Count > 0 Then
+            mAnswers.Dequeue()(frm)
+        Else
+            Click("OK")(frm)
+        End If
+    End Sub
+
+    Friend Function Click(strText As String) As Action(Of Form)
+        Return Sub(frm) All(frm).OfType(Of Button)().First(Function(b) b.Text = strText).PerformClick()
+    End Function
+
+    ''' <summary>Types a path into a file dialog and opens or saves it.</summary>
+    Friend Function FileName(strPath As String) As Action(Of Form)
+        Return Sub(frm)
+                   frm.Controls.OfType(Of ComboBox)().First().Text = strPath
+                   frm.Controls.OfType(Of Button)().First(Function(b) b.Text = "Open" OrElse b.Text = "Save").PerformClick()
+               End Sub
+    End Function
+
+    Friend Function All(ctl As Control) As IEnumerable(Of Control)
+        Return ctl.Controls.Cast(Of Control).SelectMany(Function(c) (New Control() {c}).Concat(All(c)))
+    End Function
+
+    ''' <summary>Fresh globals, settings, sample files and slip table, then the main screen shown.</summary>
+    Friend Function StartMain(Optional strCsv As String = "TANA.CSV") As StockTakeImportForm
+        Seen.Clear()
+        mAnswers.Clear()
+        gobjCommDB = New clsCommDB.mclsCommDB
+        mcnnMate = New OracleConnection
+        gobjTenpo = New clsTENPO.mclsTENPO
+        gobjBumon = New clsBUMON.mclsBUMON
+        gobjTanto = New clsTANTO.mclsTANTO
+        gobjSystm = New clsSYSTM.mclsSYSTM
+        gobjMaker = New clsMAKER.mclsMAKER
+        gobjClass = New clsCLASS.mclsCLASS
+        gobjHinban = New clsHINBAN.mclsHINBAN
+        gobjSname = New clsSNAME.mclsSNAME
+        gobjSiire = New clsSIIRE.mclsSIIRE
+        gobjSyohn = New clsSYOHN.mclsSYOHN
+        gobjTaxMF = New clsTAXMF.mclsTAXMF
+        gobjPassWord = New cls共通.mFrmPassWord
+        gobjJan = New cls共通.mClsＪＡＮ管理
+        gFrm店舗選択 = New Frm店舗選択.mFrm店舗選択
+        gobj共通TAX = New cls共通.mclsTAX
+        gobjTNATZ = New clsTNAT.ClsTNAT
+        gdtbTenpo = New DataTable : gdtbBumon = New DataTable : gdtbMaker = New DataTable : gdtbClass = New DataTable
+        gdtbSiire = New DataTable : gdtbHinban = New DataTable : gdtbTanto = New DataTable : gdtbSname = New DataTable
+        gudtTNATZ = Nothing
+        CopyIni(Application.StartupPath)
+        If strCsv IsNot Nothing Then PrepareWork(strCsv)
+        Sql("DELETE FROM TNATZ")
+        Dim frm As New StockTakeImportForm
+        frm.Show()
+        Application.DoEvents()
+        Return frm
+    End Function
+
+    Friend ReadOnly TestDir As String = AppDomain.CurrentDomain.BaseDirectory
+
+    ''' <summary>The shipped settings and definition, beside the program.</summary>
+    Friend Sub CopyIni(strProgramDir As String)
+        Directory.CreateDirectory(Path.Combine(strProgramDir, "INI"))
+        For Each strFile In Directory.GetFiles(Path.Combine(TestDir, "INI"))
+            File.Copy(strFile, Path.Combine(strProgramDir, "INI", Path.GetFileName(strFile)), True)
+        Next
+    End Sub
+
+    ''' <summary>Empty work folders, with strCsv of the test data, if any, as the read file.</summary>
+    Friend Sub PrepareWork(strCsv As String)
+        If Directory.Exists(Work) Then Directory.Delete(Work, True)
+        For Each strDir In {"READ_FILE", "READ_OK_FILE", "READ_NG_FILE", "CSV", "PDF", "LOG"}
+            Directory.CreateDirectory(Path.Combine(Work, strDir))
+        Next
+        If strCsv <> "" Then File.Copy(Path.Combine(TestDir, "data", strCsv), Path.Combine(Work, "READ_FILE", "TANA.CSV"))
+    End Sub
+
+    Friend Sub Key(frm As StockTakeImportForm, intKey As Integer)
+        frm.CntFP.cntFkey_Down_Chk(intKey)
+        Application.DoEvents()
+    End Sub
+
+    Friend Function Connect() As OracleConnection
+        Dim cnn As New OracleConnection
+        cnn.ConnectionString = "User Id=h0791qf;Password=h0791qf;Data Source=127.0.0.1:55432/h0791qf"
+        cnn.Open()
+        Return cnn
+    End Function
+
+    ''' <summary>Runs one statement on the sample database and returns its first value.</summary>
+    Friend Function Sql(strSQL As String) As Object
+        Using cnn = Connect(), cmd As New OracleCommand(strSQL, cnn)
+            Return cmd.ExecuteScalar()
+        End Using
+    End Function
+End Module
