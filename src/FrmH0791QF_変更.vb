@@ -82,7 +82,8 @@ Partial Public Class FrmH0791QF_変更
     ''' other fields, saves it to the definition file and reads it into the definition in force.
     ''' </summary>
     Private Sub subXml_Save()
-        Dim objXml As Object = mXml画面定義
+        ' Held as ValueType, not Object, so that the fields are set on this one boxed copy.
+        Dim objXml As ValueType = mXml画面定義
         For intI As Integer = 2 To 31
             subXml_Field_Set(objXml, mstrXml項目(intI - 2), gChkT(intI).Checked, CInt(Val(gtxtC(intI).Text)), gchkM(intI).Checked)
         Next
@@ -99,7 +100,7 @@ Partial Public Class FrmH0791QF_変更
     End Sub
 
     ''' <summary>Sets the flag (field 2) and, unless intColam is -1, the column and check (fields 3, 4) of one definition row.</summary>
-    Private Sub subXml_Field_Set(ByVal objXml As Object, ByVal strField As String, ByVal blnFlag As Boolean, ByVal intColam As Integer,
+    Private Sub subXml_Field_Set(ByVal objXml As ValueType, ByVal strField As String, ByVal blnFlag As Boolean, ByVal intColam As Integer,
                                  ByVal blnCheck As Boolean, Optional ByVal strName As String = Nothing)
         Dim field As System.Reflection.FieldInfo = GetType(StockTakeImportForm.XmlData).GetField(strField)
         Dim strData() As String = Split(field.GetValue(objXml), ",")

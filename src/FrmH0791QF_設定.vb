@@ -1,8 +1,8 @@
 ''' <summary>The run's setting screen: the target stores, used when the definition has no store column.</summary>
 Public Class FrmH0791QF_設定
     Inherits Form
-    Private WithEvents CntFP As New cntFkeyPanel.cntFkeyPanel With {.Location = New Point(0, 160), .Size = New Size(1012, 100)}
-    Private ReadOnly mlblTenpo As New Label With {.Location = New Point(16, 40), .Size = New Size(980, 100)}
+    Friend WithEvents CntFP As New cntFkeyPanel.cntFkeyPanel With {.Location = New Point(0, 160), .Size = New Size(1012, 100)}
+    Friend ReadOnly mlblTenpo As New Label With {.Location = New Point(16, 40), .Size = New Size(980, 100)}
 
     Public Sub New()
         Text = "設定"

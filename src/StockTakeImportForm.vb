@@ -497,7 +497,7 @@ Public Class StockTakeImportForm
                     lblNG_CO.Text = Format(gintNG_Co, "#0")
 
                     Fkey(1) = True
-                    Fkey(3) = False
+                    Fkey(3) = True
                     ' The error display, print, PDF and CSV keys are offered only when at least
                     ' one row had an error.
                     If gintOKNG_Co + gintNG_Co = 0 Then
@@ -2679,7 +2679,6 @@ FncCSV_Data_処理X:
                 gobjCommDB.psbログ出力("実行処理を終了しました。")
             Else
                 gobjCommDB.psbログ出力("実行処理を終了しました。")
-                Me.Close()
             End If
         Else
             If gblnAutoRun = False Then
@@ -2687,7 +2686,6 @@ FncCSV_Data_処理X:
                 gobjCommDB.psbログ出力("実行中にエラーが発生しました。")
             Else
                 gobjCommDB.psbログ出力("実行中にエラーが発生しました。")
-                Me.Close()
             End If
         End If
         Fkey(12) = False '実行後グレー処理

@@ -11,7 +11,7 @@ Friend Module Ui
     Friend ReadOnly Seen As New List(Of String)
     Private ReadOnly mAnswers As New Queue(Of Action(Of Form))
     Private ReadOnly mHandled As New HashSet(Of Form)
-    Private mTimer As Timer
+    <ThreadStatic> Private mTimer As Timer
 
     ''' <summary>Queues the answers to the next modal windows; one not answered is closed with OK.</summary>
     Friend Sub Answer(ParamArray answers() As Action(Of Form))
@@ -26,16 +26,22 @@ Friend Module Ui
     End Sub
 
     Private Sub subTick(sender As Object, e As EventArgs)
+        mHandled.RemoveWhere(Function(f) Not f.Visible)
         Dim frm As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Modal AndAlso f.Visible AndAlso Not mHandled.Contains(f))
         If frm Is Nothing Then Exit Sub
         mHandled.Add(frm)
         Dim fld As FieldInfo = frm.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
         Seen.Add(frm.Text & If(fld Is Nothing, "", ":" & fld.GetValue(frm)))
-        If mAnswers.Count > 0 Then
-            mAnswers.Dequeue()(frm)
-        Else
-            Click("OK")(frm)
-        End If
+        Try
+            If mAnswers.Count > 0 Then
+                mAnswers.Dequeue()(frm)
+            Else
+                Click("OK")(frm)
+            End If
+        Catch ex As Exception
+            Seen.Add("ERROR " & ex.ToString())
+            frm.Close()
+        End Try
     End Sub
 
     Friend Function Click(strText As String) As Action(Of Form)
@@ -45,7 +51,7 @@ Friend Module Ui
     ''' <summary>Types a path into a file dialog and opens or saves it.</summary>
     Friend Function FileName(strPath As String) As Action(Of Form)
         Return Sub(frm)
-                   frm.Controls.OfType(Of ComboBox)().First().Text = strPath
+                   frm.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle <> ComboBoxStyle.DropDownList).Text = strPath
                    frm.Controls.OfType(Of Button)().First(Function(b) b.Text = "Open" OrElse b.Text = "Save").PerformClick()
                End Sub
     End Function
@@ -58,6 +64,7 @@ Friend Module Ui
     Friend Function StartMain(Optional strCsv As String = "TANA.CSV") As StockTakeImportForm
         Seen.Clear()
         mAnswers.Clear()
+        Answer()
         gobjCommDB = New clsCommDB.mclsCommDB
         mcnnMate = New OracleConnection
         gobjTenpo = New clsTENPO.mclsTENPO
