@@ -45,8 +45,9 @@ Namespace Frm店舗選択
             ReDim mudtTENPO_SET(mintTenpo_Max - 1)
             mclbTenpo.Items.Clear()
             For intI As Integer = 0 To mintTenpo_Max - 1
-                mudtTENPO_SET(intI).intCd = dt.Rows(intI)("CD")
-                mudtTENPO_SET(intI).blnTSEL = Array.Exists(udtOld, Function(u) u.intCd = mudtTENPO_SET(intI).intCd AndAlso u.blnTSEL)
+                Dim intCd As Integer = dt.Rows(intI)("CD")
+                mudtTENPO_SET(intI).intCd = intCd
+                mudtTENPO_SET(intI).blnTSEL = Array.Exists(udtOld, Function(u) u.intCd = intCd AndAlso u.blnTSEL)
                 mclbTenpo.Items.Add(Format(mudtTENPO_SET(intI).intCd, "0000") & " " & dt.Rows(intI)("NAME").ToString(), mudtTENPO_SET(intI).blnTSEL)
             Next
         End Sub

@@ -60,10 +60,13 @@ Friend Module Ui
         Return ctl.Controls.Cast(Of Control).SelectMany(Function(c) (New Control() {c}).Concat(All(c)))
     End Function
 
-    ''' <summary>Fresh globals, settings, sample files and slip table, then the main screen shown.</summary>
-    Friend Function StartMain(Optional strCsv As String = "TANA.CSV") As StockTakeImportForm
+    ''' <summary>
+    ''' Fresh globals, settings (unless the test prepared them and its answers), sample files and slip
+    ''' table, then the main screen shown.
+    ''' </summary>
+    Friend Function StartMain(Optional strCsv As String = "TANA.CSV", Optional blnPrepared As Boolean = False) As StockTakeImportForm
         Seen.Clear()
-        mAnswers.Clear()
+        If Not blnPrepared Then mAnswers.Clear()
         Answer()
         gobjCommDB = New clsCommDB.mclsCommDB
         mcnnMate = New OracleConnection
@@ -86,7 +89,7 @@ Friend Module Ui
         gdtbTenpo = New DataTable : gdtbBumon = New DataTable : gdtbMaker = New DataTable : gdtbClass = New DataTable
         gdtbSiire = New DataTable : gdtbHinban = New DataTable : gdtbTanto = New DataTable : gdtbSname = New DataTable
         gudtTNATZ = Nothing
-        CopyIni(Application.StartupPath)
+        If Not blnPrepared Then CopyIni(Application.StartupPath)
         If strCsv IsNot Nothing Then PrepareWork(strCsv)
         Sql("DELETE FROM TNATZ")
         Dim frm As New StockTakeImportForm
