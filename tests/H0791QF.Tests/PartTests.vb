@@ -164,3 +164,44 @@ Public Class PartTests
         frm.Close()
     End Sub
 End Class
+
+''' <summary>The rules of the program's own controls.</summary>
+<Collection("UI")>
+Public Class ControlTests
+    <Fact>
+    Public Sub KeyPanel_RaisesOnlyEnabledKeys_ShiftKeysIncluded()
+        Dim intDown As Integer = 0
+        Dim panel As New cntFkeyPanel.cntFkeyPanel
+        panel.mcntFP_Init()
+        AddHandler panel.cntFkey_Down, Sub(e) intDown = e
+        panel.mcntFPintF_FUNC(5) = True
+        panel.cntFkey_Down_Chk(17)
+        Assert.Equal(0, intDown)
+        panel.cntFkey_Down_Chk(5)
+        Assert.Equal(5, intDown)
+        panel.mcntFPintF_FUNC(21) = True
+        panel.cntFkey_Down_Chk(21)
+        Assert.Equal(21, intDown)
+    End Sub
+
+    Private Class TypedTextBox
+        Inherits NnsTextBox.NnsTextBox
+        Public Sub Type(strKeys As String)
+            For Each chrKey As Char In strKeys
+                Dim e As New KeyPressEventArgs(chrKey)
+                OnKeyPress(e)
+                If Not e.Handled Then SelectedText = chrKey
+            Next
+        End Sub
+    End Class
+
+    <Fact>
+    Public Sub TextBox_NumericTakesDigitsOnly_TextStopsAtItsShiftJisBytes()
+        Dim txtNum As New TypedTextBox With {.NnsMode = NnsTextBox.NnsTextBox.USE_MODE.数値}
+        txtNum.Type("1a2-")
+        Assert.Equal("12", txtNum.Text)
+        Dim txtText As New TypedTextBox With {.NnsMode = NnsTextBox.NnsTextBox.USE_MODE.全角, .NnsMaxByte = 5}
+        txtText.Type("棚卸ab")
+        Assert.Equal("棚卸a", txtText.Text)
+    End Sub
+End Class
