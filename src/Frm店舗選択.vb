@@ -33,13 +33,7 @@ Namespace Frm店舗選択
         Protected Overrides Sub OnLoad(ByVal e As EventArgs)
             MyBase.OnLoad(e)
             Text = mstr名称
-            Dim dt As New DataTable
-            Using cmd As New OracleCommand("SELECT CD, NAME FROM TENPOMF WHERE KAISYA = :KAISYA ORDER BY CD", mcnnMate)
-                cmd.Parameters.Add(":KAISYA", gobjcommDB.Xml初期設定.Xml会社)
-                Using adapter As New OracleDataAdapter(cmd)
-                    adapter.Fill(dt)
-                End Using
-            End Using
+            Dim dt As DataTable = fncSelect(mcnnMate, "SELECT CD, NAME FROM TENPOMF WHERE KAISYA = :KAISYA ORDER BY CD", ":KAISYA", gobjcommDB.Xml初期設定.Xml会社)
             Dim udtOld() As TENPO_SET = mudtTENPO_SET
             mintTenpo_Max = dt.Rows.Count
             ReDim mudtTENPO_SET(mintTenpo_Max - 1)

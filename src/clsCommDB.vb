@@ -112,20 +112,15 @@ Namespace clsCommDB
         End Function
 
         Public Sub pfcGetSysdate()
-            Using cmd As New OracleCommand("SELECT TO_CHAR(CURRENT_TIMESTAMP, 'YYYYMMDD') AS D, TO_CHAR(CURRENT_TIMESTAMP, 'HH24MISS') AS T", mcnnMate),
-                  reader As OracleDataReader = cmd.ExecuteReader()
-                reader.Read()
-                mintSYSDATE = reader("D")
-                mintSYSDATE_Time = reader("T")
-            End Using
+            Dim row As DataRow = fncSelect(mcnnMate, "SELECT TO_CHAR(CURRENT_TIMESTAMP, 'YYYYMMDD') AS D, TO_CHAR(CURRENT_TIMESTAMP, 'HH24MISS') AS T").Rows(0)
+            mintSYSDATE = row("D")
+            mintSYSDATE_Time = row("T")
         End Sub
 
         ''' <summary>Takes the next document number from the database counter.</summary>
         Public Sub pfcGetRrinrSEQ_999()
-            Using cmd As New OracleCommand("UPDATE PRINTSEQ SET SEQ = MOD(SEQ, 99999999) + 1 WHERE KAISYA = :KAISYA RETURNING SEQ", mcnnMate)
-                cmd.Parameters.Add(":KAISYA", Xml初期設定.Xml会社)
-                mintPrintSEQ_999 = cmd.ExecuteScalar()
-            End Using
+            mintPrintSEQ_999 = fncSelect(mcnnMate, "UPDATE PRINTSEQ SET SEQ = MOD(SEQ, 99999999) + 1 WHERE KAISYA = :KAISYA RETURNING SEQ",
+                                         ":KAISYA", Xml初期設定.Xml会社).Rows(0)("SEQ")
         End Sub
 
         Public Sub psbログ出力(ByVal strMsg As String)
@@ -144,16 +139,9 @@ Namespace clsCommDB
 
         ''' <summary>Reads the first message numbered intFrom to intTo into mstrMsg_1.</summary>
         Public Function FncGET_MSG(ByVal intFrom As Integer, ByVal intTo As Integer) As Boolean
-            mstrMsg_1 = ""
-            Using cmd As New OracleCommand("SELECT MSG FROM MSGMF WHERE NO BETWEEN :NOFROM AND :NOTO ORDER BY NO", mcnnMate)
-                cmd.Parameters.Add(":NOFROM", intFrom)
-                cmd.Parameters.Add(":NOTO", intTo)
-                Using reader As OracleDataReader = cmd.ExecuteReader()
-                    If Not reader.Read() Then Return False
-                    mstrMsg_1 = reader("MSG")
-                End Using
-            End Using
-            Return True
+            Dim dt As DataTable = fncSelect(mcnnMate, "SELECT MSG FROM MSGMF WHERE NO BETWEEN :NOFROM AND :NOTO ORDER BY NO", ":NOFROM", intFrom, ":NOTO", intTo)
+            mstrMsg_1 = If(dt.Rows.Count = 0, "", dt.Rows(0)("MSG").ToString())
+            Return dt.Rows.Count > 0
         End Function
 
         Public Sub pfcCSV_READ_Main()

@@ -1,14 +1,10 @@
 Imports Oracle.DataAccess.Client
 
-''' <summary>What every master and data class shares: the connection, the common class and a parameterised query.</summary>
-Public MustInherit Class clsMasterBase
-    Public mcnnMate As OracleConnection
-    Public mobjcommDB As clsCommDB.mclsCommDB
-
-    ''' <summary>Runs strSQL with its parameters given as name, value pairs.</summary>
-    Protected Function fncSelect(ByVal strSQL As String, ByVal ParamArray objParams() As Object) As DataTable
+Friend Module modSelect
+    ''' <summary>Runs strSQL on cnn with its parameters given as name, value pairs.</summary>
+    Friend Function fncSelect(ByVal cnn As OracleConnection, ByVal strSQL As String, ByVal ParamArray objParams() As Object) As DataTable
         Dim dt As New DataTable
-        Using cmd As New OracleCommand(strSQL, mcnnMate)
+        Using cmd As New OracleCommand(strSQL, cnn)
             For intI As Integer = 0 To objParams.Length - 1 Step 2
                 cmd.Parameters.Add(objParams(intI), objParams(intI + 1))
             Next
@@ -18,10 +14,16 @@ Public MustInherit Class clsMasterBase
         End Using
         Return dt
     End Function
+End Module
+
+''' <summary>What every master and data class shares: the connection, the common class and its queries.</summary>
+Public MustInherit Class clsMasterBase
+    Public mcnnMate As OracleConnection
+    Public mobjcommDB As clsCommDB.mclsCommDB
 
     ''' <summary>Adds the company's rows to dtIndex, by the key columns that the caller gave it.</summary>
     Protected Function fncIndex_Fill(ByVal dtIndex As DataTable, ByVal strSQL As String, ByVal intKaisya As Integer) As Boolean
-        For Each row As DataRow In fncSelect(strSQL, ":KAISYA", intKaisya).Rows
+        For Each row As DataRow In fncSelect(mcnnMate, strSQL, ":KAISYA", intKaisya).Rows
             Dim newRow As DataRow = dtIndex.NewRow()
             For Each col As DataColumn In dtIndex.Columns
                 newRow(col) = row(col.ColumnName)
@@ -33,7 +35,7 @@ Public MustInherit Class clsMasterBase
 
     ''' <summary>The first row of strSQL, or Nothing.</summary>
     Protected Function fncFirst(ByVal strSQL As String, ByVal ParamArray objParams() As Object) As DataRow
-        Dim dt As DataTable = fncSelect(strSQL, objParams)
+        Dim dt As DataTable = fncSelect(mcnnMate, strSQL, objParams)
         Return If(dt.Rows.Count = 0, Nothing, dt.Rows(0))
     End Function
 End Class

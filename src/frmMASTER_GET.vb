@@ -43,17 +43,10 @@ Namespace frmMASTER_GET
             MyBase.OnLoad(e)
             mblnOutFlag = False
             If mintInMaster <> 14 Then Exit Sub
-            Dim dt As New DataTable
-            Using cmd As New OracleCommand("SELECT CD, NAME FROM TANTOMF WHERE KAISYA = :KAISYA AND CD BETWEEN :FROM1 AND :TO1 AND CD BETWEEN :FROM2 AND :TO2 ORDER BY CD", mcnnMate)
-                cmd.Parameters.Add(":KAISYA", mintInKaisya)
-                cmd.Parameters.Add(":FROM1", If(mblnInCond1_Flag, mlngInCond1_From, Long.MinValue))
-                cmd.Parameters.Add(":TO1", If(mblnInCond1_Flag, mlngInCond1_To, Long.MaxValue))
-                cmd.Parameters.Add(":FROM2", If(mblnInCond2_Flag, mlngInCond2_From, Long.MinValue))
-                cmd.Parameters.Add(":TO2", If(mblnInCond2_Flag, mlngInCond2_To, Long.MaxValue))
-                Using adapter As New OracleDataAdapter(cmd)
-                    adapter.Fill(dt)
-                End Using
-            End Using
+            Dim dt As DataTable = fncSelect(mcnnMate, "SELECT CD, NAME FROM TANTOMF WHERE KAISYA = :KAISYA AND CD BETWEEN :FROM1 AND :TO1 AND CD BETWEEN :FROM2 AND :TO2 ORDER BY CD",
+                                            ":KAISYA", mintInKaisya,
+                                            ":FROM1", If(mblnInCond1_Flag, mlngInCond1_From, Long.MinValue), ":TO1", If(mblnInCond1_Flag, mlngInCond1_To, Long.MaxValue),
+                                            ":FROM2", If(mblnInCond2_Flag, mlngInCond2_From, Long.MinValue), ":TO2", If(mblnInCond2_Flag, mlngInCond2_To, Long.MaxValue))
             For Each row As DataRow In dt.Rows
                 mlvwList.Items.Add(New ListViewItem(New String() {row("CD").ToString(), row("NAME").ToString()}))
             Next

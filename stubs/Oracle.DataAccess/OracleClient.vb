@@ -113,10 +113,6 @@ Namespace Oracle.DataAccess.Client
             End Set
         End Property
 
-        Public Function ExecuteReader() As OracleDataReader
-            Return New OracleDataReader(mNpg.ExecuteReader())
-        End Function
-
         Public Function ExecuteNonQuery() As Integer
             Return mNpg.ExecuteNonQuery()
         End Function
@@ -141,33 +137,6 @@ Namespace Oracle.DataAccess.Client
         Public Function Fill(dt As DataTable) As Integer
             Return mNpg.Fill(dt)
         End Function
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            mNpg.Dispose()
-        End Sub
-    End Class
-
-    Public Class OracleDataReader
-        Implements IDisposable
-        Private ReadOnly mNpg As NpgsqlDataReader
-
-        Friend Sub New(reader As NpgsqlDataReader)
-            mNpg = reader
-        End Sub
-
-        Public Function Read() As Boolean
-            Return mNpg.Read()
-        End Function
-
-        Default Public ReadOnly Property Item(strName As String) As Object
-            Get
-                Return mNpg(strName)
-            End Get
-        End Property
-
-        Public Sub Close()
-            mNpg.Close()
-        End Sub
 
         Public Sub Dispose() Implements IDisposable.Dispose
             mNpg.Dispose()
