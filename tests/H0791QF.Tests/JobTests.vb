@@ -145,11 +145,7 @@ Public Class JobTests
     <Fact>
     Public Sub ShiftF9_SavesTheChangedDefinition_AndTheNextReadUsesIt()
         Dim frm = StartMain()
-        Answer(Sub(f)
-                   gchkM(2).Checked = False
-                   CType(f, FrmH0791QF_変更).CntFP.cntFkey_Down_Chk(12)
-               End Sub)
-        Key(frm, 21)
+        ChangeDefinition(frm, Sub() gchkM(2).Checked = False)
         Assert.Contains("<Xml店舗>Dummy,              　　　　 店舗,0001,001,00000,001,0001,0005,1,</Xml店舗>",
                         File.ReadAllText(Path.Combine(Application.StartupPath, "INI", "H0791QF_棚卸CSV取込.xml"), mShift_JIS))
         Key(frm, 10)

@@ -150,13 +150,19 @@ Public Class PartTests
     End Sub
 
     <Fact>
+    Public Sub Execute_NewSlipWhenTheSystemRowsLinesAreFull()
+        Dim frm = StartMain("TANA4.CSV")
+        Key(frm, 10)
+        Key(frm, 12)
+        Assert.Equal(3L, Sql("SELECT COUNT(*) FROM TNATZ WHERE SEQ = 1"))
+        Assert.Equal(1L, Sql("SELECT COUNT(*) FROM TNATZ WHERE SEQ = 2"))
+        frm.Close()
+    End Sub
+
+    <Fact>
     Public Sub Execute_NoStoreColumnAndNoStoreSet_WritesNothing()
         Dim frm = StartMain()
-        Answer(Sub(f)
-                   gChkT(2).Checked = False
-                   CType(f, FrmH0791QF_変更).CntFP.cntFkey_Down_Chk(12)
-               End Sub)
-        Key(frm, 21)
+        ChangeDefinition(frm, Sub() gChkT(2).Checked = False)
         Key(frm, 10)
         Key(frm, 12)
         Assert.Contains(Seen, Function(s) s.EndsWith("対象店舗が設定されていません。"))

@@ -122,6 +122,15 @@ Friend Module Ui
         Application.DoEvents()
     End Sub
 
+    ''' <summary>Shift+F9: edits the definition screen and saves it with F12.</summary>
+    Friend Sub ChangeDefinition(frm As StockTakeImportForm, edit As Action)
+        Answer(Sub(f)
+                   edit()
+                   CType(f, FrmH0791QF_変更).CntFP.cntFkey_Down_Chk(12)
+               End Sub)
+        Key(frm, 21)
+    End Sub
+
     Friend Function Connect() As OracleConnection
         Dim cnn As New OracleConnection
         cnn.ConnectionString = "User Id=h0791qf;Password=h0791qf;Data Source=127.0.0.1:55432/h0791qf"
