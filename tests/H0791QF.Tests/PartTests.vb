@@ -134,6 +134,30 @@ Public Class PartTests
     End Sub
 
     <Fact>
+    Public Sub Start_DefinitionFromTheSystemFolder_ElseTheDefaultWritten()
+        Dim enc = Text.Encoding.GetEncoding("Shift_JIS")
+        Dim strIni As String = Path.Combine(Application.StartupPath, "INI", "H0791QF_初期設定.xml")
+        Dim strDef As String = Path.Combine(Application.StartupPath, "INI", "H0791QF_棚卸CSV取込.xml")
+        PrepareWork("")
+        CopyIni(Application.StartupPath)
+        Directory.CreateDirectory(Path.Combine(Work, "SYS", "INI"))
+        File.WriteAllText(Path.Combine(Work, "SYS", "INI", "H0791QF_棚卸CSV取込.xml"), File.ReadAllText(strDef, enc).Replace("棚卸ＣＳＶ取込処理", "本部棚卸"), enc)
+        File.WriteAllText(strIni, File.ReadAllText(strIni, enc).Replace("<XmlSYSTEM_DIR />", "<XmlSYSTEM_DIR>" & Work & "/SYS</XmlSYSTEM_DIR>"), enc)
+        Dim frm = StartMain(Nothing, blnPrepared:=True)
+        Assert.Equal("本部棚卸", gHeaderTitle)
+        frm.Close()
+
+        ' The default's OK folder is c:\Mate\READ_OK_FILE, which here is a folder of that name in the working folder.
+        Process.Start("mkdir", "-p 'c:\Mate\READ_OK_FILE'").WaitForExit()
+        CopyIni(Application.StartupPath)
+        File.Delete(strDef)
+        frm = StartMain(Nothing, blnPrepared:=True)
+        Assert.Equal("棚卸ＣＳＶ取込処理", gHeaderTitle)
+        Assert.Contains("<Xml読込ファイル>c:\Mate\READ_FILE,TANA.CSV,", File.ReadAllText(strDef, enc))
+        frm.Close()
+    End Sub
+
+    <Fact>
     Public Sub Start_UnknownStaffOpensThePicker()
         CopyIni(Application.StartupPath)
         Dim strIni As String = Path.Combine(Application.StartupPath, "INI", "H0791QF_初期設定.xml")
