@@ -153,6 +153,8 @@ Namespace GrapeCity.ActiveReports.Viewer.Win
         Public Sub New()
             Controls.Add(mtxtPages)
             Controls.Add(Toolbar.ToolStrip)
+            ' A key typed in the page box is the viewer's own KeyDown, as in the real viewer.
+            AddHandler mtxtPages.KeyDown, Sub(sender, e) OnKeyDown(e)
         End Sub
 
         Public Property Document As GrapeCity.ActiveReports.Document.SectionDocument

@@ -84,7 +84,7 @@ Public Class JobTests
 
     <Fact>
     Public Sub F5F6F7_ShowPrintAndWritePdfOfTheErrorRows()
-        Dim strPreview As String = ""
+        Dim strPreview As String = "", blnOpen As Boolean = True
         Dim strPdf As String = Path.Combine(Work, "PDF", "err.PDF")
         Dim frm = StartMain()
         Key(frm, 10)
@@ -95,14 +95,23 @@ Public Class JobTests
                        Application.DoEvents()
                    Loop
                    strPreview = viewer.PagesText
-                   f.Close()
-               End Sub)
+                   ' Typed in the preview: F9 opens the print dialog (cancelled), F1 closes the preview.
+                   f.BeginInvoke(Sub()
+                                     Press(f, Keys.F9)
+                                     Press(f, Keys.F1)
+                                     blnOpen = f.Visible
+                                     If blnOpen Then f.Close()
+                                 End Sub)
+               End Sub, Click("Cancel"))
         Key(frm, 5)
+        Assert.False(blnOpen)
+        Assert.Equal("Print", Seen(1))
         Assert.Contains("2 20261215 3 0 0 0 4901234567894 処理エラー ,店舗(3)", strPreview)
         Assert.Contains("3 0 0 0 0 0 0 未処理エラー ,全体長(4)", strPreview)
-        Answer(Click("Cancel"))
+        Answer(Click("OK"))
         Key(frm, 6)
         Assert.Equal("Print", Seen.Last())
+        Assert.Contains("未処理エラー ,全体長(4)", PrintedText())
         Answer(FileName(strPdf))
         Key(frm, 7)
         Dim strText As String = PdfText(strPdf)
@@ -212,6 +221,19 @@ Public Class JobTests
                    All(f).OfType(Of TextBox)().Single().Text = strPassWord
                    Click("OK")(f)
                End Sub
+    End Function
+
+    ''' <summary>The text of the file that the printer stand-in writes, waited for until it is whole, at most 20 s.</summary>
+    Friend Shared Function PrintedText() As String
+        Dim dtmEnd As Date = Now.AddSeconds(20)
+        Dim strFile As String = Nothing
+        Do Until strFile IsNot Nothing AndAlso File.ReadAllText(strFile).TrimEnd().EndsWith("%%EOF") OrElse Now > dtmEnd
+            Threading.Thread.Sleep(200)
+            strFile = Directory.GetFiles(Printed, "*.pdf").SingleOrDefault()
+        Loop
+        Dim strText As String = PdfText(strFile)
+        File.Delete(strFile)
+        Return strText
     End Function
 
     Friend Shared Function PdfText(strPdf As String) As String

@@ -174,6 +174,20 @@ Public Class PartTests
     End Sub
 
     <Fact>
+    Public Sub Print_TheInstalledPrinterOfTheSettings_PrintsWithoutTheDialog()
+        CopyIni(Application.StartupPath)
+        Dim strIni As String = Path.Combine(Application.StartupPath, "INI", "H0791QF_初期設定.xml")
+        Dim enc = Text.Encoding.GetEncoding("Shift_JIS")
+        File.WriteAllText(strIni, File.ReadAllText(strIni, enc).Replace("<Xmlプリンター />", "<Xmlプリンター>PDF</Xmlプリンター>"), enc)
+        Dim frm = StartMain(blnPrepared:=True)
+        Key(frm, 10)
+        Key(frm, 6)
+        Assert.DoesNotContain("Print", Seen)
+        Assert.Contains("処理エラー ,店舗(3)", JobTests.PrintedText())
+        frm.Close()
+    End Sub
+
+    <Fact>
     Public Sub Execute_NewSlipWhenTheSystemRowsLinesAreFull()
         Dim frm = StartMain("TANA4.CSV")
         Key(frm, 10)

@@ -7,6 +7,8 @@ Imports Oracle.DataAccess.Client
 ''' </summary>
 Friend Module Ui
     Friend ReadOnly Work As String = "/tmp/H0791QF"
+    ''' <summary>Where the printer stand-in (stubs/printer/start.sh) writes each printed job.</summary>
+    Friend ReadOnly Printed As String = If(Environment.GetEnvironmentVariable("H0791QF_PRINT_OUT"), "/tmp/h0791qf-print")
     ''' <summary>Title and text of each modal window met.</summary>
     Friend ReadOnly Seen As New List(Of String)
     Private ReadOnly mAnswers As New Queue(Of Action(Of Form))
@@ -108,17 +110,37 @@ Friend Module Ui
         Next
     End Sub
 
-    ''' <summary>Empty work folders, with strCsv of the test data, if any, as the read file.</summary>
+    ''' <summary>Empty work and printed folders, with strCsv of the test data, if any, as the read file.</summary>
     Friend Sub PrepareWork(strCsv As String)
         If Directory.Exists(Work) Then Directory.Delete(Work, True)
         For Each strDir In {"READ_FILE", "READ_OK_FILE", "READ_NG_FILE", "CSV", "PDF", "LOG"}
             Directory.CreateDirectory(Path.Combine(Work, strDir))
+        Next
+        For Each strFile In Directory.GetFiles(Printed)
+            File.Delete(strFile)
         Next
         If strCsv <> "" Then File.Copy(Path.Combine(TestDir, "data", strCsv), Path.Combine(Work, "READ_FILE", "TANA.CSV"))
     End Sub
 
     Friend Sub Key(frm As StockTakeImportForm, intKey As Integer)
         frm.CntFP.cntFkey_Down_Chk(intKey)
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>
+    ''' A key as the keyboard sends it: a key-down message posted to the window's focused control, the
+    ''' innermost active one (with no window manager, focus is not given back after a dialog).
+    ''' </summary>
+    Friend Sub Press(frm As Form, key As Keys)
+        Dim ctl As Control = frm
+        Do While TypeOf ctl Is ContainerControl AndAlso CType(ctl, ContainerControl).ActiveControl IsNot Nothing
+            ctl = CType(ctl, ContainerControl).ActiveControl
+        Loop
+        Dim swf As Assembly = GetType(Control).Assembly
+        Dim typMsg As Type = swf.GetType("System.Windows.Forms.Msg")
+        swf.GetType("System.Windows.Forms.XplatUI").GetMethod("PostMessage", BindingFlags.NonPublic Or BindingFlags.Static, Nothing,
+                                                             {GetType(IntPtr), typMsg, GetType(IntPtr), GetType(IntPtr)}, Nothing) _
+            .Invoke(Nothing, {ctl.Handle, [Enum].ToObject(typMsg, &H100), New IntPtr(key), IntPtr.Zero})
         Application.DoEvents()
     End Sub
 
