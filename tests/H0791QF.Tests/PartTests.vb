@@ -136,13 +136,11 @@ Public Class PartTests
     <Fact>
     Public Sub Start_DefinitionFromTheSystemFolder_ElseTheDefaultWritten()
         Dim enc = Text.Encoding.GetEncoding("Shift_JIS")
-        Dim strIni As String = Path.Combine(Application.StartupPath, "INI", "H0791QF_初期設定.xml")
         Dim strDef As String = Path.Combine(Application.StartupPath, "INI", "H0791QF_棚卸CSV取込.xml")
         PrepareWork("")
-        CopyIni(Application.StartupPath)
+        ChangeSettings("<XmlSYSTEM_DIR />", "<XmlSYSTEM_DIR>" & Work & "/SYS</XmlSYSTEM_DIR>")
         Directory.CreateDirectory(Path.Combine(Work, "SYS", "INI"))
         File.WriteAllText(Path.Combine(Work, "SYS", "INI", "H0791QF_棚卸CSV取込.xml"), File.ReadAllText(strDef, enc).Replace("棚卸ＣＳＶ取込処理", "本部棚卸"), enc)
-        File.WriteAllText(strIni, File.ReadAllText(strIni, enc).Replace("<XmlSYSTEM_DIR />", "<XmlSYSTEM_DIR>" & Work & "/SYS</XmlSYSTEM_DIR>"), enc)
         Dim frm = StartMain(Nothing, blnPrepared:=True)
         Assert.Equal("本部棚卸", gHeaderTitle)
         frm.Close()
@@ -159,10 +157,7 @@ Public Class PartTests
 
     <Fact>
     Public Sub Start_UnknownStaffOpensThePicker()
-        CopyIni(Application.StartupPath)
-        Dim strIni As String = Path.Combine(Application.StartupPath, "INI", "H0791QF_初期設定.xml")
-        Dim enc = Text.Encoding.GetEncoding("Shift_JIS")
-        File.WriteAllText(strIni, File.ReadAllText(strIni, enc).Replace("<Xml担当者>1<", "<Xml担当者>99<"), enc)
+        ChangeSettings("<Xml担当者>1<", "<Xml担当者>99<")
         Answer(Sub(f)
                    All(f).OfType(Of ListView)().Single().Items(0).Selected = True
                    Click("選択")(f)
@@ -175,10 +170,7 @@ Public Class PartTests
 
     <Fact>
     Public Sub Print_TheInstalledPrinterOfTheSettings_PrintsWithoutTheDialog()
-        CopyIni(Application.StartupPath)
-        Dim strIni As String = Path.Combine(Application.StartupPath, "INI", "H0791QF_初期設定.xml")
-        Dim enc = Text.Encoding.GetEncoding("Shift_JIS")
-        File.WriteAllText(strIni, File.ReadAllText(strIni, enc).Replace("<Xmlプリンター />", "<Xmlプリンター>PDF</Xmlプリンター>"), enc)
+        ChangeSettings("<Xmlプリンター />", "<Xmlプリンター>PDF</Xmlプリンター>")
         Dim frm = StartMain(blnPrepared:=True)
         Key(frm, 10)
         Key(frm, 6)

@@ -110,6 +110,14 @@ Friend Module Ui
         Next
     End Sub
 
+    ''' <summary>The shipped settings and definition beside the program, with one text of the settings replaced.</summary>
+    Friend Sub ChangeSettings(strFrom As String, strTo As String)
+        Dim enc = Text.Encoding.GetEncoding("Shift_JIS")
+        Dim strIni As String = Path.Combine(Application.StartupPath, "INI", "H0791QF_初期設定.xml")
+        CopyIni(Application.StartupPath)
+        File.WriteAllText(strIni, File.ReadAllText(strIni, enc).Replace(strFrom, strTo), enc)
+    End Sub
+
     ''' <summary>Empty work and printed folders, with strCsv of the test data, if any, as the read file.</summary>
     Friend Sub PrepareWork(strCsv As String)
         If Directory.Exists(Work) Then Directory.Delete(Work, True)
