@@ -8,6 +8,6 @@ sed -i "s|^Out .*|Out $out|" /etc/cups/cups-pdf.conf
 mkdir -p "$out" /run/cups
 lpstat -r | grep -q "is running" || cupsd
 for i in $(seq 50); do lpstat -r | grep -q "is running" && break; sleep 0.2; done
-lpstat -p PDF >/dev/null 2>&1 || lpadmin -p PDF -E -v cups-pdf:/ -m lsb/usr/cups-pdf/CUPS-PDF_opt.ppd 2>/dev/null
+lpstat -p PDF >/dev/null 2>&1 || lpadmin -p PDF -E -v cups-pdf:/ -m lsb/usr/cups-pdf/CUPS-PDF_opt.ppd
 lpadmin -d PDF
 echo "Printer PDF ready (the default), printed files in $out"
