@@ -206,6 +206,8 @@ Public Class StockTakeImportForm
 
         mstrCommand = Command()
         subXml_画面定義_Read()      '画面定義レード
+        ' A definition that can't be read has closed the form, and the shared objects with it.
+        If Me.IsDisposed Then Exit Sub
 
         ' The definition XML has to be read first, because entries 201 to 203 supply the read, OK
         ' and error file paths. The OK file name carries the date when the form was shown; the
@@ -1668,7 +1670,7 @@ FncCSV_Data_処理X:
                 If gint1LineFlag > 0 Then intI = intI - 1
                 If gint2LineFlag > 0 Then intI = intI - 1
                 objReader.Close()
-                ' Reopened and held until Fnc実行後処理, or until a failed read releases it.
+                ' Reopened and held until Fnc実行後処理, or until a failed read or a screen reset releases it.
                 Fs_READ = File.Open(gstrReadFile, FileMode.Open, FileAccess.ReadWrite)
                 gblnRead_File_Lock = True      'READファイルロック中
                 lblRead_Co.Text = Format(intI, "#,##0")
@@ -2329,11 +2331,11 @@ FncCSV_Data_処理X:
     ''' values always win.
     ''' </summary>
     Private Sub subSyohn_Data_Set(ByVal intline As Integer)
-        ' The supplier is taken from the product only when gintKoteiSiire is 0 and item 6 is not
+        ' The supplier is taken from the product only when gintKoteiSiire is 0 and item 14 is not
         ' flagged.
         With gudtTNATZ(intline)
             '仕入先固定なしの場合、商品マスターの仕入先
-            If gintKoteiSiire = 0 And gudt項目Data(6).intFlag = 0 Then
+            If gintKoteiSiire = 0 And gudt項目Data(14).intFlag = 0 Then
                 .mintSIIRE = gobjSyohn.mudtSYOHN(0).mintSIIRE
             End If
             If gudt項目Data(13).intFlag = 0 Then
@@ -2410,9 +2412,9 @@ FncCSV_Data_処理X:
             End If
         End With
         If blnTAX Then
-            FncTAX_Comp = FncTaxSyori(intDATE, intTaxNo, 1, mintHasu, True, decSou)
+            FncTAX_Comp = FncTaxSyori(intDATE, intTaxNo, intTAXKUBN, mintHasu, True, decSou)
         Else
-            FncTAX_Comp = FncTaxSyori(intDATE, intTaxNo, 1, mintHasu, False, decSou)
+            FncTAX_Comp = FncTaxSyori(intDATE, intTaxNo, intTAXKUBN, mintHasu, False, decSou)
         End If
 
     End Function
@@ -2541,7 +2543,7 @@ FncCSV_Data_処理X:
                     gobjCommDB.mstrCSV_Write_File_Name = gstrOKFile
                     ' An OK line is "正常,row,date,time," followed by the original text unchanged.
                     stBuffer = "正常," & Format(intI, "#0") & "," & Format(gudtTNATZ(intI).mintSyoriDate, "00000000") & "," & Format(gudtTNATZ(intI).mintSyoriTime, "00000000") & "," & stBuffer
-                    gobjCommDB.pfcCSV_Write_Item(gstrPGMID, True, stBuffer)
+                    If Not gobjCommDB.pfcCSV_Write_Item(gstrPGMID, True, stBuffer) Then Fnc実行後処理_Go = False
                 Else
                     gobjCommDB.mstrCSV_Write_File_Name = gstrNGFile
                     If gudtTNATZ(intI).mintERR = 9 Then
@@ -2549,7 +2551,7 @@ FncCSV_Data_処理X:
                     Else
                         stBuffer = "処理エラー," & Format(intI, "#0") & "," & Replace(gudtTNATZ(intI).mstrErr, ",", "") & "," & stBuffer
                     End If
-                    gobjCommDB.pfcCSV_Write_Item(gstrPGMID, True, stBuffer)
+                    If Not gobjCommDB.pfcCSV_Write_Item(gstrPGMID, True, stBuffer) Then Fnc実行後処理_Go = False
                     '-------------------------------------------------------------------------------------
                 End If
                 CntFP.mcntFPintPbar(1) = intI
@@ -2576,6 +2578,7 @@ FncCSV_Data_処理X:
         Else    '自由店舗選択
             If gFrm店舗選択.mintTenpo_Max = 0 Then
                 MsgBox("対象店舗が設定されていません。")
+                blnRC = False
             Else
                 intTenpo_Max = 0
                 With gFrm店舗選択
@@ -2655,8 +2658,9 @@ FncCSV_Data_処理X:
             CntFP.mcntFPintPbar(1) = intI
             Call CntFP.cntsubFP_Disp(6)          'プログレスバー表示
         Next
-        ' Lines still pending after the loop form the last slip and must be flushed here.
-        If gintWriteLine > 0 Then
+        ' Lines still pending after the loop form the last slip and are flushed here, unless a write
+        ' failed.
+        If blnSTATUS And gintWriteLine > 0 Then
             blnSTATUS = FncTNAT_Write()
             Call SubData_New()
         End If
@@ -2845,6 +2849,19 @@ FncCSV_Data_処理X:
         End If
         lblTouroku_Co.Text = ""
 
+        ' A reset gives up the locks that a read took, so the next read can open the files.
+        If gblnRead_File_Lock Then
+            Fs_READ.Close()
+            gblnRead_File_Lock = False      'READファイルクローズ中
+        End If
+        If gblnOK_File_Lock Then
+            Fs_OK.Close()
+            gblnOK_File_Lock = False      'OKファイルクローズ中
+        End If
+        If gblnNG_File_Lock Then
+            Fs_NG.Close()
+            gblnNG_File_Lock = False      'NGファイルクローズ中
+        End If
         gFrm店舗選択.mstr名称 = "対象店舗自由"
         gFrm店舗選択.subProc_Ｇ全解除()
         Fkey(1) = True

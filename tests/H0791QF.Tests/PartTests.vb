@@ -190,6 +190,44 @@ Public Class PartTests
     End Sub
 
     <Fact>
+    Public Sub Execute_AFailedSlipOrOkFileKeepsTheReadFile()
+        Dim strRead As String = Path.Combine(Work, "READ_FILE", "TANA.CSV")
+        ' The first slip's sales total overflows its column; the fourth row waits for the next slip.
+        Dim frm = StartMain("TANA4.CSV")
+        File.WriteAllText(strRead, File.ReadAllText(strRead).Replace("4901234567894,2", "4901234567894,9999999999"))
+        Key(frm, 10)
+        Key(frm, 12)
+        Assert.Contains(Seen, Function(s) s.EndsWith("実行中にエラーが発生しました。"))
+        Assert.Equal(0L, Sql("SELECT COUNT(*) FROM TNATZ"))
+        Assert.True(File.Exists(strRead))
+        frm.Close()
+
+        frm = StartMain()
+        Key(frm, 10)
+        Directory.Delete(Path.Combine(Work, "READ_OK_FILE"))
+        Key(frm, 12)
+        Assert.Contains(Seen, Function(s) s.EndsWith("実行中にエラーが発生しました。"))
+        Assert.True(File.Exists(strRead))
+        frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Read_TheFilesSupplierStays_AndTheTaxClassRulesTheCostWithTax()
+        Dim frm = StartMain()
+        ChangeDefinition(frm, Sub()
+                                  gChkT(11).Checked = True : gtxtC(11).Text = "6"
+                                  gChkT(18).Checked = True : gtxtC(18).Text = "7"
+                              End Sub)
+        File.WriteAllText(Path.Combine(Work, "READ_FILE", "TANA.CSV"), "h" & vbLf & "1,20261215,10,4901234567894,3,500,90" & vbLf & "1,20261215,10,4909876543217,1,500,1000")
+        Key(frm, 10)
+        Assert.Equal(500, gudtTNATZ(2).mintSIIRE)
+        ' Class 1 adds the department's 10 %; class 2 (the shirt's) leaves the cost as it is.
+        Assert.Equal(99D, gudtTNATZ(1).mdecDKINS)
+        Assert.Equal(1000D, gudtTNATZ(2).mdecDKINS)
+        frm.Close()
+    End Sub
+
+    <Fact>
     Public Sub Execute_NoStoreColumnAndNoStoreSet_WritesNothing()
         Dim frm = StartMain()
         ChangeDefinition(frm, Sub() gChkT(2).Checked = False)
