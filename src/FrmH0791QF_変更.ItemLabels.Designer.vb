@@ -1,5 +1,4 @@
 Partial Class FrmH0791QF_変更
-    Inherits System.Windows.Forms.Form
 
 #Region "Windows フォーム デザイナーで生成されたコード "
 
@@ -8,7 +7,7 @@ Partial Class FrmH0791QF_変更
     '''このメソッドの内容をコード エディタで変更しないでください。
     '''</summary>
     <System.Diagnostics.DebuggerStepThrough()>
-    Private Sub InitializeComponentPart2()
+    Private Sub InitializeItemLabels()
 
         '
         'lblM28

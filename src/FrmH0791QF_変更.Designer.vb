@@ -1111,11 +1111,11 @@ Partial Class FrmH0791QF_変更
         '
         Me.lblM28.AutoEllipsis = True
         Me.lblM28.FlatStyle = System.Windows.Forms.FlatStyle.Popup
-        Me.InitializeComponentPart2()
-        Me.InitializeComponentPart3()
-        Me.InitializeComponentPart4()
-        Me.InitializeComponentPart5()
-        Me.InitializeComponentPart6()
+        Me.InitializeItemLabels()
+        Me.InitializeCheckBoxes()
+        Me.InitializeColumnBoxes21To60()
+        Me.InitializeColumnBoxes01To20And66To80()
+        Me.InitializePanelsAndForm()
 
     End Sub
     'フォームがコンポーネントの一覧をクリーンアップするために dispose をオーバーライドします。

@@ -1,11 +1,10 @@
 Partial Class FrmH0791QF_変更
-    Inherits System.Windows.Forms.Form
 
     'メモ: 以下のプロシージャは Windows フォーム デザイナーで必要です。
     'Windows フォーム デザイナーを使用して変更できます。  
     'コード エディターを使って変更しないでください。
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart4()
+    Private Sub InitializeColumnBoxes21To60()
         '
         'TxtC28
         '
