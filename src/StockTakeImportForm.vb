@@ -81,8 +81,6 @@ Public Class StockTakeImportForm
 
 #End Region
     Private Sub mFrmH0791QF_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim bln新規担当者 As Boolean
-
         gstrVER = "Ver " & Me.ProductVersion                    'バーションセット
         gstrAPL_PATH = Application.StartupPath
         'DB接続
@@ -177,8 +175,6 @@ Public Class StockTakeImportForm
                 ' 0 means no limit was set, so 100 lines per slip is used.
                 If gintTADENGYO = 0 Then
                     gintTADENGYO = 100
-                Else
-                    gintTADENGYO = gintTADENGYO
                 End If
             End If
         End With
@@ -428,7 +424,6 @@ Public Class StockTakeImportForm
     ''' Numbers above 12 are the shifted keys: 13 is Shift+F1, 17 is Shift+F5, 21 is Shift+F9.
     ''' </summary>
     Private Sub CntFP_cntFkey_Down(ByVal e As Integer) Handles CntFP.cntFkey_Down
-        Dim intRC As Integer
         Select Case e
             Case 1
                 Me.Close()
@@ -475,8 +470,7 @@ Public Class StockTakeImportForm
                 Me.CntFP.cntsubFP_Disp(5)                '共通メッセージ
 
                 ' The PDF report opens only when a file name was chosen (status 0).
-                intRC = subPDFFile_Out()
-                If intRC = 0 Then
+                If subPDFFile_Out() = 0 Then
                     gintPrintType = 3
                     frmResult.ShowDialog()
                     frmResult = Nothing
@@ -606,11 +600,9 @@ Public Class StockTakeImportForm
                 Call Me.CntFP.cntsubFP_Disp(1)           'Ｆキー表示
 
         End Select
-        e = 0
     End Sub
 
     Private Sub sub処理区分画面設定()
-        Dim strLabel As String
 
     End Sub
 
@@ -667,7 +659,6 @@ Public Class StockTakeImportForm
     ''' an unknown code reopens the staff picker.
     ''' </summary>
     Private Sub subTANTO_Get(ByVal blnCheck As Boolean) '対象担当者　任意
-        Dim strPassWork As String   'パスワード
         Dim lngTANTO As Long        'INPUT担当者
         Dim blnRC As Boolean        'INPUT担当者
         ' Set up front and cleared only in subTANTO_OK, so every failure path leaves it set.
@@ -723,8 +714,6 @@ Public Class StockTakeImportForm
     '   CLOSE
     '===============
     Private Sub mFrmH0791QF_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
-        Dim intRet As Integer
-
 #Region "初期設定ＸＭＬ更新"
         '初期設定ダイアログ初期化
         gobjCommDB.Xml初期設定.Xml担当者 = Format(glngIni担当者, "00000")         '入力初期値
@@ -820,7 +809,6 @@ Public Class StockTakeImportForm
         Return blnSTATUS
     End Function
     Private Sub subＣＳＶ書出処理()    'ＣＳＶ書出し
-        Dim strFileName As String
         Dim intStatus As Integer
 
         With gobjCommDB
@@ -839,7 +827,6 @@ Public Class StockTakeImportForm
         gobjCommDB.mstrCSV_Write_Filter = "CSVファイル(*.csv)|*.CSV"
         gobjCommDB.mstrCSV_Write_Filter_Chk = ".CSV"
         gobjCommDB.pfcCSV_Write_Main()
-        strFileName = gobjCommDB.mstrCSV_Write_File_Name
         intStatus = gobjCommDB.mintCSV_Write_Status
 
         Select Case intStatus
@@ -912,7 +899,6 @@ Public Class StockTakeImportForm
     End Function
     Private Function fncCSV_Write_Title() As Boolean
         Dim strData As String       '
-        Dim intI As Integer
 
         strData = ""
 
@@ -970,8 +956,7 @@ Public Class StockTakeImportForm
                     strData = strData & .mstrErr & ","
                     If FncCSV_Write(strData) = False Then
                         blnSTATUS = False
-                        ' Exit Function returns False, the default of the unassigned result.
-                        Exit Function
+                        Return blnSTATUS
                     Else
                         CntFP.mcntFPintPbar(1) = intI
                         Call CntFP.cntsubFP_Disp(6)          'プログレスバー表示
@@ -988,7 +973,6 @@ Public Class StockTakeImportForm
     End Function
     Private Function FncCSV_Write(ByVal strData As String) As Boolean
         Dim blnSTATUS As Boolean
-        Dim corStings As String
         blnSTATUS = True
         If gobjCommDB.pfcCSV_Write_Item(gstrPGMID, True, strData) Then
         Else
@@ -1062,8 +1046,6 @@ Public Class StockTakeImportForm
         Dim blnSTATUS As Boolean    '
         Dim objReader As System.IO.StreamReader
         Dim intErrLine As Integer
-        Dim intI As Integer
-        Dim intRC As Integer
         Dim intGyou As Integer
 
         blnSTATUS = True
@@ -1077,7 +1059,6 @@ Public Class StockTakeImportForm
         gintOK_Co = 0   'エラーのないファイル　件数
         gintOKNG_Co = 0 '処理エラー　件数
         gintNG_Co = 0
-        intRC = 0
         ReDim gudtTNATZ(0)
         ' The progress maximum is the row count that FncFile_Check placed in the label, so that
         ' check must run first.
@@ -1145,7 +1126,6 @@ Public Class StockTakeImportForm
     End Function
     Private Function FncCSV_Data_処理(ByVal strData As String, ByVal intLine As Integer) As Boolean
         Dim i As Integer
-        Dim intMJ As Integer
         Dim intXML As Integer
         Dim arrData() As String
 
@@ -1532,7 +1512,6 @@ FncCSV_Data_処理X:
         Dim int金額原価無 As Integer
         Dim int金額売価有 As Integer
         Dim int金額売価無 As Integer
-        Dim dec個数 As Decimal
         Dim dec自動配分前原価 As Decimal
         Dim dec自動配分前原価S As Decimal
         Dim dec自動配分前売価 As Decimal
@@ -2278,7 +2257,6 @@ FncCSV_Data_処理X:
 
     Private Sub subBUMON_Data_GET(ByVal intline As Integer)
 
-        Dim intTAXKUBN As Integer      '
         Dim intBUMON As Integer
 
         intBUMON = gudtTNATZ(intline).mintBUMON
@@ -2289,12 +2267,8 @@ FncCSV_Data_処理X:
             .mudtBUMON(0).mintCD = intBUMON         '
             ' If the department is not found, tax class 9 stays on the row.
             If .fnc部門_get() Then
-                If gudtTNATZ(intline).mintTAXKUBN = 9 Then
-                    '9:部門　　
-                    gudtTNATZ(intline).mintTAXKUBN = .mudtBUMON(0).mintSIRTAX     '
-                Else
-                    gudtTNATZ(intline).mintTAXKUBN = .mudtBUMON(0).mintSIRTAX     '
-                End If
+                '9:部門　　
+                gudtTNATZ(intline).mintTAXKUBN = .mudtBUMON(0).mintSIRTAX     '
             End If
         End With
     End Sub
@@ -2411,11 +2385,7 @@ FncCSV_Data_処理X:
                 intTaxNo = 1
             End If
         End With
-        If blnTAX Then
-            FncTAX_Comp = FncTaxSyori(intDATE, intTaxNo, intTAXKUBN, mintHasu, True, decSou)
-        Else
-            FncTAX_Comp = FncTaxSyori(intDATE, intTaxNo, intTAXKUBN, mintHasu, False, decSou)
-        End If
+        FncTAX_Comp = FncTaxSyori(intDATE, intTaxNo, intTAXKUBN, mintHasu, blnTAX, decSou)
 
     End Function
     Private Function FncTaxSyori(ByVal intDate As Integer, ByVal intTaxNo As Integer, ByVal intTaxKubn As Integer, ByVal intHasu As Integer, ByVal blnIN As Boolean, ByVal decSouData As Decimal) As Decimal
@@ -2477,7 +2447,6 @@ FncCSV_Data_処理X:
     End Sub
     Private Function Fnc実行後処理() As Boolean
         Fnc実行後処理 = True
-        Dim fInfo As System.IO.FileInfo
         ' The locks taken by FncFile_Check must be released before the OK and NG files are written
         ' and the read file is deleted.
         If gblnRead_File_Lock Then
@@ -2496,8 +2465,7 @@ FncCSV_Data_処理X:
         ' The read file is deleted only after the OK and NG files have been written, so a failed
         ' run leaves it for another import.
         If Fnc実行後処理_Go() Then
-            fInfo = New System.IO.FileInfo(gstrReadFile)          '読込ファイル削除
-            fInfo.Delete()
+            File.Delete(gstrReadFile)          '読込ファイル削除
         Else
             Fnc実行後処理 = False
         End If
@@ -2567,7 +2535,6 @@ FncCSV_Data_処理X:
         Return Fnc実行後処理_Go
     End Function
     Private Function Fnc実行処理() As Boolean
-        Dim intTenpo_Max As Integer
         Dim intI As Integer
         Dim intTENPO As Integer
         Dim blnRC As Boolean
@@ -2580,7 +2547,6 @@ FncCSV_Data_処理X:
                 MsgBox("対象店舗が設定されていません。")
                 blnRC = False
             Else
-                intTenpo_Max = 0
                 With gFrm店舗選択
                     gintTenpo_max = 0
                     For intI = 0 To .mintTenpo_Max - 1
@@ -2796,27 +2762,17 @@ FncCSV_Data_処理X:
         End With
     End Sub
     Private Function FncTNAT_Write() As Boolean
-        Dim int_M_Max As Integer
-        Dim strData As String
         FncTNAT_Write = True
-        int_M_Max = gudtM.Length - 1
-        strData = ""
         '--------------------------------------------------
-        ReDim gobjTNATZ.mudtM(gudtM.Length) '********
         gobjTNATZ.mudtM = gudtM
         ' Equals the number of lines in the slip, because index 0 of gudtM is unused.
-        gobjTNATZ.mintM_udt_Max = int_M_Max
+        gobjTNATZ.mintM_udt_Max = gudtM.Length - 1
         gobjTNATZ.mudtKey = gudtKEY   'tnat Primary Key
         FncTNAT_Write = gobjTNATZ.FncTNATZ_Insert_Syori()
-
-        strData = strData & "店舗:" & Format(gudtKEY.intTENPO, "#0") & ","
-        strData = strData & "区分:" & Format(gudtKEY.intKUBN, "#0") & ","
-        strData = strData & "伝票番号:" & Format(gudtKEY.intDENP, "#0") & ","
 
     End Function
 
     Public Sub sub画面初期化()       '新規処理
-        Dim strREADFile As String
         txtRead_File.Text = gstrReadFile           '読込ファイル
         txtOK_File.Text = gstrOKFile           '正常ファイル
         txtNG_File.Text = gstrNGFile           'エラーファイル
@@ -2887,7 +2843,6 @@ FncCSV_Data_処理X:
         Call CntFP.cntsubFP_Disp(6)          'プログレスバー表示
     End Sub
     Private Function subPDFFile_Out() As Integer      'ＰＤＦファイル出力
-        Dim strFileName As String
         Dim intStatus As Integer
 
 
@@ -2898,7 +2853,6 @@ FncCSV_Data_処理X:
         gobjCommDB.mstrCSV_Write_Filter = "PDFファイル(*.pdf)|*.PDF"
         gobjCommDB.mstrCSV_Write_Filter_Chk = ".PDF"
         gobjCommDB.pfcCSV_Write_Main()
-        strFileName = gobjCommDB.mstrCSV_Write_File_Name
         intStatus = gobjCommDB.mintCSV_Write_Status
 
         Select Case intStatus
