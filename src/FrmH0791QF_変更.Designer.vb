@@ -348,7 +348,7 @@ Partial Class FrmH0791QF_変更
         Me.TxtC62 = New NnsTextBox.NnsTextBox()
         Me.TxtC61 = New NnsTextBox.NnsTextBox()
         Me.CntFP = New cntFkeyPanel.cntFkeyPanel()
-        Me.CntHP = New cntHaedPanel.cntHeadPanel()
+        Me.CntHP = New cntHeadPanel.cntHeadPanel()
         Me.SuspendLayout()
         '
         'lblH1
@@ -1471,5 +1471,5 @@ Partial Class FrmH0791QF_変更
     Friend WithEvents TxtC62 As NnsTextBox.NnsTextBox
     Friend WithEvents TxtC61 As NnsTextBox.NnsTextBox
     Friend WithEvents CntFP As cntFkeyPanel.cntFkeyPanel
-    Friend WithEvents CntHP As cntHaedPanel.cntHeadPanel
+    Friend WithEvents CntHP As cntHeadPanel.cntHeadPanel
 End Class

@@ -430,14 +430,14 @@ Public Class StockTakeImportForm
             Case 3  'F3
                 sub画面初期化()
             Case 5  'F5   エラー表示
-                Dim FrmH0791QF As mFrmRptPrint = New mFrmRptPrint
+                Dim frmResult As mFrmRptPrint = New mFrmRptPrint
                 ' The print form reads gintPrintType, so it has to be set before ShowDialog: 1
                 ' shows on screen, 2 prints, 3 outputs PDF.
                 gintPrintType = 1
-                FrmH0791QF.ShowDialog()
-                FrmH0791QF = Nothing
+                frmResult.ShowDialog()
+                frmResult = Nothing
             Case 6 'F6　  エラー印字
-                Dim FrmH0781QF As mFrmRptPrint = New mFrmRptPrint
+                Dim frmResult As mFrmRptPrint = New mFrmRptPrint
                 gintPrintType = 2
                 With gobjCommDB
                     If .FncGET_MSG(24, 24) Then
@@ -448,8 +448,8 @@ Public Class StockTakeImportForm
                 Me.CntFP.cntsubFP_Disp(5)                '共通メッセージ
                 Call CntFP.Refresh()
 
-                FrmH0781QF.ShowDialog()
-                FrmH0781QF = Nothing
+                frmResult.ShowDialog()
+                frmResult = Nothing
 
                 '*****************************************************
                 With gobjCommDB
@@ -770,7 +770,7 @@ Public Class StockTakeImportForm
                 .mstrCSV_Read_Path = gstrIniCSV_READ_PATH
             End If
             .mstrCSV_Read_File_Name = "*.CSV"
-            .mstrCSV_Raed_Name = "*.CSV"
+            .mstrCSV_Read_Name = "*.CSV"
             ' This second assignment is the title in effect for the read dialog.
             .mstrCSV_Read_Title = Replace(Replace(gHeaderTitle, ChrW(&H3000), ""), " ", "") & "_" & gstrPGMID & ".csv"
             .pfcCSV_READ_Main()
@@ -1140,8 +1140,8 @@ Public Class StockTakeImportForm
         ' ("全体長(n)"). For example, the default layout uses columns 1 to 5, so a 4-field row fails.
         ' An empty line splits into one field and fails the same way.
         If arrData.Length < gintMax_SITZMcolam Then
-            Call FncFncCSV_Data_Set(intLine, 92, "9")
-            Call FncFncCSV_Data_Set(intLine, 91, "全体長(" & arrData.Length & ")")
+            Call FncCSV_Data_Set(intLine, 92, "9")
+            Call FncCSV_Data_Set(intLine, 91, "全体長(" & arrData.Length & ")")
             FncCSV_Data_処理 = False
             GoTo FncCSV_Data_処理X
         End If
@@ -1220,8 +1220,8 @@ FncCSV_Data_処理X:
                     strData = "0"     '数字の場合
                 End If
             Else
-                Call FncFncCSV_Data_Set(intLine, 90, "1")       'エラーをＳＥＴ
-                Call FncFncCSV_Data_Set(intLine, 91, strName & "(Nu)")       'エラー内容をＳＥＴ
+                Call FncCSV_Data_Set(intLine, 90, "1")       'エラーをＳＥＴ
+                Call FncCSV_Data_Set(intLine, 91, strName & "(Nu)")       'エラー内容をＳＥＴ
             End If
         Else
             ' Checks run in the order numeric, zero, bytes. Only the first failure is recorded,
@@ -1229,18 +1229,18 @@ FncCSV_Data_処理X:
             If FncNumeric_check(strData, intNumeric) Then       '数字チェックOK
                 If FncZero_check(strData, intZero, intNumeric) Then     'ゼロチェックＯＫ
                     If FncByte_check(strData, intByte, intNumeric) Then     'Byteチェック
-                        Call FncFncCSV_Data_Set(intLine, intXml, strData)
+                        Call FncCSV_Data_Set(intLine, intXml, strData)
                     Else
-                        Call FncFncCSV_Data_Set(intLine, 90, "1")       'エラーをＳＥＴ
-                        Call FncFncCSV_Data_Set(intLine, 91, strName & "(B)")       'エラー内容をＳＥＴ
+                        Call FncCSV_Data_Set(intLine, 90, "1")       'エラーをＳＥＴ
+                        Call FncCSV_Data_Set(intLine, 91, strName & "(B)")       'エラー内容をＳＥＴ
                     End If
                 Else
-                    Call FncFncCSV_Data_Set(intLine, 90, "1")       'エラーをＳＥＴ
-                    Call FncFncCSV_Data_Set(intLine, 91, strName & "(Z)")       'エラー内容をＳＥＴ
+                    Call FncCSV_Data_Set(intLine, 90, "1")       'エラーをＳＥＴ
+                    Call FncCSV_Data_Set(intLine, 91, strName & "(Z)")       'エラー内容をＳＥＴ
                 End If
             Else
-                Call FncFncCSV_Data_Set(intLine, 90, "1")       'エラーをＳＥＴ
-                Call FncFncCSV_Data_Set(intLine, 91, strName & "(N)")       'エラー内容をＳＥＴ
+                Call FncCSV_Data_Set(intLine, 90, "1")       'エラーをＳＥＴ
+                Call FncCSV_Data_Set(intLine, 91, strName & "(N)")       'エラー内容をＳＥＴ
             End If
         End If
     End Function
@@ -1292,11 +1292,11 @@ FncCSV_Data_処理X:
         End If
     End Function
 
-    Private Function FncFncCSV_Data_Set(ByVal intLine As Integer, ByVal intXml As Integer, ByVal strData As String) As Boolean
+    Private Function FncCSV_Data_Set(ByVal intLine As Integer, ByVal intXml As Integer, ByVal strData As String) As Boolean
         Dim strName As String
         Dim intCheck As Integer
 
-        FncFncCSV_Data_Set = True
+        FncCSV_Data_Set = True
 
         strName = ""
         intCheck = 0

@@ -62,7 +62,7 @@ Namespace clsCommDB
         Public mstrCSV_Read_Title As String
         Public mstrCSV_Read_Path As String
         Public mstrCSV_Read_File_Name As String
-        Public mstrCSV_Raed_Name As String
+        Public mstrCSV_Read_Name As String
         ''' <summary>0 chosen, 1 no such file, 2 file in use, 3 cancelled.</summary>
         Public mintCSV_Read_Status As Integer
 
@@ -150,7 +150,7 @@ Namespace clsCommDB
                 .Title = mstrCSV_Read_Title
                 .InitialDirectory = mstrCSV_Read_Path
                 .FileName = mstrCSV_Read_File_Name
-                .Filter = "CSVファイル(" & mstrCSV_Raed_Name & ")|" & mstrCSV_Raed_Name & "|すべてのファイル(*.*)|*.*"
+                .Filter = "CSVファイル(" & mstrCSV_Read_Name & ")|" & mstrCSV_Read_Name & "|すべてのファイル(*.*)|*.*"
                 .CheckFileExists = False
                 If .ShowDialog() <> DialogResult.OK Then
                     mintCSV_Read_Status = 3

@@ -1,4 +1,4 @@
-Namespace cntHaedPanel
+Namespace cntHeadPanel
     ''' <summary>
     ''' Header panel: 0 title, 1 program id, 2 version, 3/4 store label and number, 5/6 terminal label
     ''' and number, 7/8/9 staff label, code and name.

@@ -8,8 +8,8 @@ Imports GrapeCity.Viewer.Common
 Public Class mFrmRptPrint
     Const mstrPGMID = "mFrmRptPrint"
 
-    Private WithEvents btn1 As New ToolStripButton("F1 終了")
-    Private WithEvents btn2 As New ToolStripButton("F9 印刷")
+    Private WithEvents btnEnd As New ToolStripButton("F1 終了")
+    Private WithEvents btnPrint As New ToolStripButton("F9 印刷")
 
 
     ''' <summary>
@@ -55,25 +55,25 @@ Public Class mFrmRptPrint
         Select Case gintPrintType
             Case 1 'プレビュー
 
-                ' The report is built through Thread1, which hands the work back to the UI thread.
+                ' The report is built through subReportThread, which hands the work back to the UI thread.
                 ' It therefore runs once the UI thread is free, normally after Load returns, so
                 ' the log line below is written before the report exists.
-                Dim tasukuyo1 As Thread
-                tasukuyo1 = New Thread(New ThreadStart(AddressOf Thread1))
-                tasukuyo1.IsBackground = True
-                tasukuyo1.SetApartmentState(ApartmentState.STA)
-                tasukuyo1.Start()
+                Dim thdReport As Thread
+                thdReport = New Thread(New ThreadStart(AddressOf subReportThread))
+                thdReport.IsBackground = True
+                thdReport.SetApartmentState(ApartmentState.STA)
+                thdReport.Start()
 
 
                 gobjCommDB.psbログ出力("mFrmRptPrint," & Replace(Replace(gHeaderTitle, "　", ""), " ", "") & "プレビュー ,文書管理連番 :" & Format(gobjCommDB.mintPrintSEQ_999, "00000000") & ",担当者 : " & Format(glngIni担当者, "####0"))
 
 
             Case 2 '即印字
-                Dim rpt666 As New RptH0791QF_Out
+                Dim rptOut As New RptH0791QF_Out
 
                 Dim blnPrint As Boolean = False
 
-                Viewer1.Document = rpt666.Document
+                Viewer1.Document = rptOut.Document
 
                 ' A non-blank gstrPrinterNm overwrites the global gstrIniプリンター, so the override
                 ' also applies to later prints.
@@ -88,9 +88,9 @@ Public Class mFrmRptPrint
 
                     ' An empty or "NON" printer shows the print dialog and the progress dialog
                     ' instead of printing directly.
-                    rpt666.Run(False)
+                    rptOut.Run(False)
 
-                    GrapeCity.ActiveReports.PrintExtension.Print(rpt666.Document, True, True)
+                    GrapeCity.ActiveReports.PrintExtension.Print(rptOut.Document, True, True)
 
                 Else
                     'プリンター制御
@@ -101,26 +101,26 @@ Public Class mFrmRptPrint
                             If strInstalledNm = gstrIniプリンター Then
 
 
-                                rpt666.Document.Printer.PrinterName = gstrIniプリンター
+                                rptOut.Document.Printer.PrinterName = gstrIniプリンター
 
-                                rpt666.Run(False)
+                                rptOut.Run(False)
 
-                                GrapeCity.ActiveReports.PrintExtension.Print(rpt666.Document, False, False)
+                                GrapeCity.ActiveReports.PrintExtension.Print(rptOut.Document, False, False)
 
                                 blnPrint = True
 
                                 ' Stops at the first match so the report is printed only once.
-                                GoTo StopLoop_PrinetrName
+                                GoTo StopLoop_PrinterName
                             End If
                         Next
-StopLoop_PrinetrName:
+StopLoop_PrinterName:
                         ' A configured printer that is not installed falls back to the print
                         ' dialog.
                         If blnPrint = False Then
 
-                            rpt666.Run(False)
+                            rptOut.Run(False)
 
-                            GrapeCity.ActiveReports.PrintExtension.Print(rpt666.Document, True, True)
+                            GrapeCity.ActiveReports.PrintExtension.Print(rptOut.Document, True, True)
                         End If
 
                     Finally
@@ -135,13 +135,13 @@ StopLoop_PrinetrName:
 
 
             Case 3 'ＰＤＦ
-                Dim rpt666 As New RptH0791QF_Out
+                Dim rptOut As New RptH0791QF_Out
 
-                Viewer1.Document = rpt666.Document
+                Viewer1.Document = rptOut.Document
 
-                rpt666.Run()
+                rptOut.Run()
 
-                PdfExport1.Export(rpt666.Document, gobjCommDB.mstrCSV_Write_File_Name)
+                PdfExport1.Export(rptOut.Document, gobjCommDB.mstrCSV_Write_File_Name)
 
                 Me.Close()
                 gobjCommDB.psbログ出力("mFrmRptPrint," & Replace(Replace(gHeaderTitle, "　", ""), " ", "") & "ＰＤＦ ,文書管理連番 :" & Format(gobjCommDB.mintPrintSEQ_999, "00000000") & ",担当者 : " & Format(glngIni担当者, "####0"))
@@ -155,7 +155,7 @@ StopLoop_PrinetrName:
     ''' Viewer1 belongs to the UI thread, so this thread only passes subCreateRun over and waits for
     ''' it to finish.
     ''' </summary>
-    Private Sub Thread1()
+    Private Sub subReportThread()
 
 
         '' Thread から別の Thread を起動
@@ -169,15 +169,15 @@ StopLoop_PrinetrName:
 
     Private Sub subCreateRun()
 
-        Dim rpt555 As New RptH0791QF_Out
+        Dim rptOut As New RptH0791QF_Out
 
-        Viewer1.Document = rpt555.Document
+        Viewer1.Document = rptOut.Document
 
         ' Only 1 selects Run(True); any other value, including 0, uses the default run.
         If gintIniTotalPage = 1 Then
-            rpt555.Run(True)
+            rptOut.Run(True)
         Else
-            rpt555.Run()
+            rptOut.Run()
         End If
 
 
@@ -196,8 +196,8 @@ StopLoop_PrinetrName:
         ' The buttons go on the viewer's own toolbar, print before exit. Shown fires once per
         ' form, so they are added only once.
         Dim ts As ToolStrip = Viewer1.Toolbar.ToolStrip
-        ts.Items.Add(Me.btn2)
-        ts.Items.Add(Me.btn1)
+        ts.Items.Add(Me.btnPrint)
+        ts.Items.Add(Me.btnEnd)
 
     End Sub
 
@@ -213,11 +213,11 @@ StopLoop_PrinetrName:
     End Sub
 
     '印刷ボタンをクリック
-    Private Sub btn2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn2.Click
+    Private Sub btn2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
         subPRINT_Go()
 
     End Sub
-    Private Sub btn1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn1.Click
+    Private Sub btn1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEnd.Click
         Me.Close()
     End Sub
 
