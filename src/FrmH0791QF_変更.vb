@@ -63,7 +63,7 @@ Partial Public Class FrmH0791QF_変更
     End Sub
 
     Private Sub FrmH0791QF_変更_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Me.KeyDown
-        If e.KeyCode >= Keys.F1 And e.KeyCode <= Keys.F24 Then CntFP.cntFkey_Down_Chk(e.KeyCode - 111)
+        If e.KeyCode >= Keys.F1 And e.KeyCode <= Keys.F24 Then CntFP.cntFkey_Down_Chk(e.KeyCode - Keys.F1 + 1)
     End Sub
 
     Private Sub CntFP_cntFkey_Down(ByVal e As Integer) Handles CntFP.cntFkey_Down

@@ -239,83 +239,83 @@ Public Class StockTakeImportForm
         '**************
         Me.CntFP.mcntFPintF_FUNC(0) = True
 
-        Me.CntFP.mcntFPintF_FUNC(1) = True                       'F1 終了キー設定
-        Me.CntFP.mcntFPstrL_NAME(1) = "F1"                      'F1 キー名称
-        Me.CntFP.mcntFPstrB_NAME(1) = "終了"                    'F1 ボタン名称
-        Me.CntFP.mcntFPcolBColor(1) = System.Drawing.Color.LightCoral
-        Me.CntFP.mcntFPcolFColor(1) = System.Drawing.Color.Black
+        Me.CntFP.mcntFPintF_FUNC(C_終了) = True                       'F1 終了キー設定
+        Me.CntFP.mcntFPstrL_NAME(C_終了) = "F1"                      'F1 キー名称
+        Me.CntFP.mcntFPstrB_NAME(C_終了) = "終了"                    'F1 ボタン名称
+        Me.CntFP.mcntFPcolBColor(C_終了) = System.Drawing.Color.LightCoral
+        Me.CntFP.mcntFPcolFColor(C_終了) = System.Drawing.Color.Black
 
-        Me.CntFP.mcntFPintF_FUNC(3) = True                       'F3 中止キー設定
-        Me.CntFP.mcntFPstrL_NAME(3) = "F3"                      'F3 キー名称
-        Me.CntFP.mcntFPstrB_NAME(3) = "中止"                    'F3 ボタン名称
-        Me.CntFP.mcntFPcolBColor(3) = System.Drawing.Color.LightPink
-        Me.CntFP.mcntFPcolFColor(3) = System.Drawing.Color.Red
+        Me.CntFP.mcntFPintF_FUNC(C_中止) = True                       'F3 中止キー設定
+        Me.CntFP.mcntFPstrL_NAME(C_中止) = "F3"                      'F3 キー名称
+        Me.CntFP.mcntFPstrB_NAME(C_中止) = "中止"                    'F3 ボタン名称
+        Me.CntFP.mcntFPcolBColor(C_中止) = System.Drawing.Color.LightPink
+        Me.CntFP.mcntFPcolFColor(C_中止) = System.Drawing.Color.Red
 
-        Me.CntFP.mcntFPintF_FUNC(5) = True                       'F5 キー設定
-        Me.CntFP.mcntFPstrL_NAME(5) = "F5"                      'F5 キー名称
-        Me.CntFP.mcntFPstrB_NAME(5) = "ｴﾗｰ表示"                    'F5 ボタン名称
-        Me.CntFP.mcntFPcolBColor(5) = gcolBフリー
-        Me.CntFP.mcntFPcolFColor(5) = gcolFフリー
+        Me.CntFP.mcntFPintF_FUNC(C_表示) = True                       'F5 キー設定
+        Me.CntFP.mcntFPstrL_NAME(C_表示) = "F5"                      'F5 キー名称
+        Me.CntFP.mcntFPstrB_NAME(C_表示) = "ｴﾗｰ表示"                    'F5 ボタン名称
+        Me.CntFP.mcntFPcolBColor(C_表示) = gcolBフリー
+        Me.CntFP.mcntFPcolFColor(C_表示) = gcolFフリー
 
-        Me.CntFP.mcntFPintF_FUNC(6) = True                       'F6 キー設定
-        Me.CntFP.mcntFPstrL_NAME(6) = "F6"                      'F6 キー名称
-        Me.CntFP.mcntFPstrB_NAME(6) = "ｴﾗｰ印字"                    'F6 ボタン名称
-        Me.CntFP.mcntFPcolBColor(6) = gcolB新規
-        Me.CntFP.mcntFPcolFColor(6) = gcolF新規
+        Me.CntFP.mcntFPintF_FUNC(C_印字) = True                       'F6 キー設定
+        Me.CntFP.mcntFPstrL_NAME(C_印字) = "F6"                      'F6 キー名称
+        Me.CntFP.mcntFPstrB_NAME(C_印字) = "ｴﾗｰ印字"                    'F6 ボタン名称
+        Me.CntFP.mcntFPcolBColor(C_印字) = gcolB新規
+        Me.CntFP.mcntFPcolFColor(C_印字) = gcolF新規
 
-        Me.CntFP.mcntFPintF_FUNC(7) = True                       'F7 キー設定
-        Me.CntFP.mcntFPstrL_NAME(7) = "F7"                      'F7 キー名称
-        Me.CntFP.mcntFPstrB_NAME(7) = "ｴﾗｰＰＤＦ"                    'F7 ボタン名称
-        Me.CntFP.mcntFPcolBColor(7) = gcolB変更
-        Me.CntFP.mcntFPcolFColor(7) = gcolF変更
+        Me.CntFP.mcntFPintF_FUNC(C_ＰＤＦ) = True                       'F7 キー設定
+        Me.CntFP.mcntFPstrL_NAME(C_ＰＤＦ) = "F7"                      'F7 キー名称
+        Me.CntFP.mcntFPstrB_NAME(C_ＰＤＦ) = "ｴﾗｰＰＤＦ"                    'F7 ボタン名称
+        Me.CntFP.mcntFPcolBColor(C_ＰＤＦ) = gcolB変更
+        Me.CntFP.mcntFPcolFColor(C_ＰＤＦ) = gcolF変更
 
-        Me.CntFP.mcntFPintF_FUNC(8) = True                       'F8 キー設定
-        Me.CntFP.mcntFPstrL_NAME(8) = "F8"                      'F8 キー名称
-        Me.CntFP.mcntFPstrB_NAME(8) = "ｴﾗｰCSV"                    'F8 ボタン名称
-        Me.CntFP.mcntFPcolBColor(8) = gcolB削除
-        Me.CntFP.mcntFPcolFColor(8) = gcolF削除
+        Me.CntFP.mcntFPintF_FUNC(C_ＣＳＶ) = True                       'F8 キー設定
+        Me.CntFP.mcntFPstrL_NAME(C_ＣＳＶ) = "F8"                      'F8 キー名称
+        Me.CntFP.mcntFPstrB_NAME(C_ＣＳＶ) = "ｴﾗｰCSV"                    'F8 ボタン名称
+        Me.CntFP.mcntFPcolBColor(C_ＣＳＶ) = gcolB削除
+        Me.CntFP.mcntFPcolFColor(C_ＣＳＶ) = gcolF削除
 
-        Me.CntFP.mcntFPintF_FUNC(9) = True                       'F9 キー設定
-        Me.CntFP.mcntFPstrL_NAME(9) = "F9"                      'F9 キー名称
-        Me.CntFP.mcntFPstrB_NAME(9) = "定義確認"                    'F9 ボタン名称
-        Me.CntFP.mcntFPcolBColor(9) = gcolB印字
-        Me.CntFP.mcntFPcolFColor(9) = gcolF印字
+        Me.CntFP.mcntFPintF_FUNC(C_確認) = True                       'F9 キー設定
+        Me.CntFP.mcntFPstrL_NAME(C_確認) = "F9"                      'F9 キー名称
+        Me.CntFP.mcntFPstrB_NAME(C_確認) = "定義確認"                    'F9 ボタン名称
+        Me.CntFP.mcntFPcolBColor(C_確認) = gcolB印字
+        Me.CntFP.mcntFPcolFColor(C_確認) = gcolF印字
 
-        Me.CntFP.mcntFPintF_FUNC(10) = True                     'F10　キー設定
-        Me.CntFP.mcntFPstrL_NAME(10) = "F10"                    'F10 キー名称
-        Me.CntFP.mcntFPstrB_NAME(10) = "読込"                   'F10 ボタン名称
-        Me.CntFP.mcntFPcolBColor(10) = System.Drawing.Color.LightGray
-        Me.CntFP.mcntFPcolFColor(10) = System.Drawing.Color.Black
+        Me.CntFP.mcntFPintF_FUNC(C_読込) = True                     'F10　キー設定
+        Me.CntFP.mcntFPstrL_NAME(C_読込) = "F10"                    'F10 キー名称
+        Me.CntFP.mcntFPstrB_NAME(C_読込) = "読込"                   'F10 ボタン名称
+        Me.CntFP.mcntFPcolBColor(C_読込) = System.Drawing.Color.LightGray
+        Me.CntFP.mcntFPcolFColor(C_読込) = System.Drawing.Color.Black
 
-        Me.CntFP.mcntFPintF_FUNC(11) = False                     'F11 キー設定
-        Me.CntFP.mcntFPstrL_NAME(11) = "F11"                    'F11 キー名称
-        Me.CntFP.mcntFPstrB_NAME(11) = "検索"                   'F11 ボタン名称
-        Me.CntFP.mcntFPcolBColor(11) = System.Drawing.Color.LightGray
-        Me.CntFP.mcntFPcolFColor(11) = System.Drawing.Color.Black
+        Me.CntFP.mcntFPintF_FUNC(C_検索) = False                     'F11 キー設定
+        Me.CntFP.mcntFPstrL_NAME(C_検索) = "F11"                    'F11 キー名称
+        Me.CntFP.mcntFPstrB_NAME(C_検索) = "検索"                   'F11 ボタン名称
+        Me.CntFP.mcntFPcolBColor(C_検索) = System.Drawing.Color.LightGray
+        Me.CntFP.mcntFPcolFColor(C_検索) = System.Drawing.Color.Black
 
-        Me.CntFP.mcntFPintF_FUNC(12) = True                       'F12 設定
-        Me.CntFP.mcntFPstrL_NAME(12) = "F12"                   'F12 キー名称
-        Me.CntFP.mcntFPstrB_NAME(12) = "実行"          'F12 ボタン名称
-        Me.CntFP.mcntFPcolBColor(12) = System.Drawing.Color.WhiteSmoke
-        Me.CntFP.mcntFPcolFColor(12) = System.Drawing.Color.DarkGreen
+        Me.CntFP.mcntFPintF_FUNC(C_実行) = True                       'F12 設定
+        Me.CntFP.mcntFPstrL_NAME(C_実行) = "F12"                   'F12 キー名称
+        Me.CntFP.mcntFPstrB_NAME(C_実行) = "実行"          'F12 ボタン名称
+        Me.CntFP.mcntFPcolBColor(C_実行) = System.Drawing.Color.WhiteSmoke
+        Me.CntFP.mcntFPcolFColor(C_実行) = System.Drawing.Color.DarkGreen
 
-        Me.CntFP.mcntFPintF_FUNC(13) = True                       'SHIFT+F1 設定
-        Me.CntFP.mcntFPstrL_NAME(13) = "F1 "                   'SHIFT+F1 キー名称
-        Me.CntFP.mcntFPstrB_NAME(13) = "担当者"                'SHIFT+F1 ボタン名称
-        Me.CntFP.mcntFPcolBColor(13) = System.Drawing.Color.LightGray
-        Me.CntFP.mcntFPcolFColor(13) = System.Drawing.Color.Black
+        Me.CntFP.mcntFPintF_FUNC(C_担当) = True                       'SHIFT+F1 設定
+        Me.CntFP.mcntFPstrL_NAME(C_担当) = "F1 "                   'SHIFT+F1 キー名称
+        Me.CntFP.mcntFPstrB_NAME(C_担当) = "担当者"                'SHIFT+F1 ボタン名称
+        Me.CntFP.mcntFPcolBColor(C_担当) = System.Drawing.Color.LightGray
+        Me.CntFP.mcntFPcolFColor(C_担当) = System.Drawing.Color.Black
 
-        Me.CntFP.mcntFPintF_FUNC(21) = True                       'SHIFT+F9 設定
-        Me.CntFP.mcntFPstrL_NAME(21) = "F9 "                    'SHIFT+F9 キー名称
-        Me.CntFP.mcntFPstrB_NAME(21) = "定義変更"               'SHIFT+F9 ボタン名称
-        Me.CntFP.mcntFPcolBColor(21) = System.Drawing.Color.LightPink
-        Me.CntFP.mcntFPcolFColor(21) = System.Drawing.Color.Red
+        Me.CntFP.mcntFPintF_FUNC(C_変更) = True                       'SHIFT+F9 設定
+        Me.CntFP.mcntFPstrL_NAME(C_変更) = "F9 "                    'SHIFT+F9 キー名称
+        Me.CntFP.mcntFPstrB_NAME(C_変更) = "定義変更"               'SHIFT+F9 ボタン名称
+        Me.CntFP.mcntFPcolBColor(C_変更) = System.Drawing.Color.LightPink
+        Me.CntFP.mcntFPcolFColor(C_変更) = System.Drawing.Color.Red
 
-        Me.CntFP.mcntFPintF_FUNC(17) = True                       'SHIFT+F5 設定
-        Me.CntFP.mcntFPstrL_NAME(17) = "F5 "                   'SHIFT+F5 キー名称
-        Me.CntFP.mcntFPstrB_NAME(17) = "設定"                'SHIFT+F5 ボタン名称
-        Me.CntFP.mcntFPcolBColor(17) = System.Drawing.Color.LightGray
-        Me.CntFP.mcntFPcolFColor(17) = System.Drawing.Color.Black
+        Me.CntFP.mcntFPintF_FUNC(C_設定) = True                       'SHIFT+F5 設定
+        Me.CntFP.mcntFPstrL_NAME(C_設定) = "F5 "                   'SHIFT+F5 キー名称
+        Me.CntFP.mcntFPstrB_NAME(C_設定) = "設定"                'SHIFT+F5 ボタン名称
+        Me.CntFP.mcntFPcolBColor(C_設定) = System.Drawing.Color.LightGray
+        Me.CntFP.mcntFPcolFColor(C_設定) = System.Drawing.Color.Black
 
         '************************************
         For intI = 1 To 24
@@ -388,9 +388,9 @@ Public Class StockTakeImportForm
 #End Region
 
 #Region "FUNCTION KEY"    ' FUNCTION KEY DOWN 時の処理
-        ' Keys.F1 is 112, so subtracting 111 numbers F1 to F24 as 1 to 24.
+        ' F1 to F24 are numbered 1 to 24.
         If e.KeyCode >= Keys.F1 And e.KeyCode <= Keys.F24 Then
-            CntFP.cntFkey_Down_Chk(e.KeyCode - 111)
+            CntFP.cntFkey_Down_Chk(e.KeyCode - Keys.F1 + 1)
             Exit Sub
         End If
 #End Region
@@ -425,18 +425,18 @@ Public Class StockTakeImportForm
     ''' </summary>
     Private Sub CntFP_cntFkey_Down(ByVal e As Integer) Handles CntFP.cntFkey_Down
         Select Case e
-            Case 1
+            Case C_終了
                 Me.Close()
-            Case 3  'F3
+            Case C_中止  'F3
                 sub画面初期化()
-            Case 5  'F5   エラー表示
+            Case C_表示  'F5   エラー表示
                 Dim frmResult As mFrmRptPrint = New mFrmRptPrint
                 ' The print form reads gintPrintType, so it has to be set before ShowDialog: 1
                 ' shows on screen, 2 prints, 3 outputs PDF.
                 gintPrintType = 1
                 frmResult.ShowDialog()
                 frmResult = Nothing
-            Case 6 'F6　  エラー印字
+            Case C_印字 'F6　  エラー印字
                 Dim frmResult As mFrmRptPrint = New mFrmRptPrint
                 gintPrintType = 2
                 With gobjCommDB
@@ -459,7 +459,7 @@ Public Class StockTakeImportForm
                 End With
                 Me.CntFP.cntsubFP_Disp(5)                '共通メッセージ
                 '*****************************************************
-            Case 7 'F7　  エラーPDF
+            Case C_ＰＤＦ 'F7　  エラーPDF
                 Dim frmResult As New mFrmRptPrint
 
                 With gobjCommDB
@@ -475,15 +475,15 @@ Public Class StockTakeImportForm
                     frmResult.ShowDialog()
                     frmResult = Nothing
                 End If
-            Case 8 'F8　  エラーCSV
+            Case C_ＣＳＶ 'F8　  エラーCSV
                 subＣＳＶ書出処理()         'ＣＳＶファイル出力
-            Case 9  '定義確認
+            Case C_確認  '定義確認
                 Dim frmChange As FrmH0791QF_変更 = New FrmH0791QF_変更
                 frmChange.gblnRead_only = True
                 frmChange.ShowDialog()
                 frmChange = Nothing
                 Call Me.CntFP.cntsubFP_Disp(1)           'Ｆキー表示
-            Case 10 '読込
+            Case C_読込 '読込
                 If FncCSV読込処理() = False Then
                     Call sub画面初期化()
                 Else
@@ -492,57 +492,57 @@ Public Class StockTakeImportForm
                     lblOKNG_Co.Text = Format(gintOKNG_Co, "#0")
                     lblNG_CO.Text = Format(gintNG_Co, "#0")
 
-                    Fkey(1) = True
-                    Fkey(3) = True
+                    Fkey(C_終了) = True
+                    Fkey(C_中止) = True
                     ' The error display, print, PDF and CSV keys are offered only when at least
                     ' one row had an error.
                     If gintOKNG_Co + gintNG_Co = 0 Then
-                        Fkey(5) = False
-                        Fkey(6) = False
-                        Fkey(7) = False
-                        Fkey(8) = False
+                        Fkey(C_表示) = False
+                        Fkey(C_印字) = False
+                        Fkey(C_ＰＤＦ) = False
+                        Fkey(C_ＣＳＶ) = False
                     Else
-                        Fkey(5) = True
-                        Fkey(6) = True
-                        Fkey(7) = True
-                        Fkey(8) = True
+                        Fkey(C_表示) = True
+                        Fkey(C_印字) = True
+                        Fkey(C_ＰＤＦ) = True
+                        Fkey(C_ＣＳＶ) = True
                     End If
                     ' Reading is locked until F3 resets the screen, so the results cannot be
                     ' replaced before execution.
-                    Fkey(10) = False
-                    Fkey(9) = False
-                    Fkey(11) = False
+                    Fkey(C_読込) = False
+                    Fkey(C_確認) = False
+                    Fkey(C_検索) = False
                     ' Execution is offered when any row can be written, including soft-error rows.
                     If gintOK_Co + gintOKNG_Co = 0 Then
-                        Fkey(12) = False
+                        Fkey(C_実行) = False
                     Else
-                        Fkey(12) = True
+                        Fkey(C_実行) = True
                     End If
-                    Fkey(13) = False
-                    Fkey(21) = False    '定義変更
-                    Fkey(17) = False
+                    Fkey(C_担当) = False
+                    Fkey(C_変更) = False    '定義変更
+                    Fkey(C_設定) = False
                     Call subFkey_Function()
-                    Call Me.CntFP.cntsubFP_Focus(12)
+                    Call Me.CntFP.cntsubFP_Focus(C_実行)
                 End If
-            Case 11 '検索
+            Case C_検索 '検索
                 If FncCSV検索処理() = False Then
                     Call sub画面初期化()
                 Else
                     txtRead_File.Text = gstrCSV_File_Name
                     gstrReadFile = gstrCSV_File_Name
                 End If
-            Case 12
+            Case C_実行
                 Fnc実行処理()
-            Case 13 '担当者
+            Case C_担当 '担当者
                 mblnChk_Cancel = True
                 Call subHome_Key_Down(0)
-            Case 17 '設定
+            Case C_設定 '設定
 
                 Dim frmSetting As FrmH0791QF_設定 = New FrmH0791QF_設定
                 frmSetting.ShowDialog()
                 frmSetting = Nothing
                 Call Me.CntFP.cntsubFP_Disp(1)           'Ｆキー表示
-            Case 21 '定義変更
+            Case C_変更 '定義変更
                 ' Every XmlData field is copied to the change form. A new field added to the
                 ' structure must also be added here.
                 Dim frmChange As New FrmH0791QF_変更
@@ -2658,7 +2658,7 @@ FncCSV_Data_処理X:
                 gobjCommDB.psbログ出力("実行中にエラーが発生しました。")
             End If
         End If
-        Fkey(12) = False '実行後グレー処理
+        Fkey(C_実行) = False '実行後グレー処理
         Call subFkey_Function()
         Return blnSTATUS
     End Function
@@ -2820,20 +2820,20 @@ FncCSV_Data_処理X:
         End If
         gFrm店舗選択.mstr名称 = "対象店舗自由"
         gFrm店舗選択.subProc_Ｇ全解除()
-        Fkey(1) = True
-        Fkey(3) = False
+        Fkey(C_終了) = True
+        Fkey(C_中止) = False
 
-        Fkey(5) = False
-        Fkey(6) = False
-        Fkey(7) = False
-        Fkey(8) = False
-        Fkey(10) = True
-        Fkey(9) = True
-        Fkey(11) = True
-        Fkey(12) = False
-        Fkey(13) = True
-        Fkey(17) = True
-        Fkey(21) = True     '定義変更
+        Fkey(C_表示) = False
+        Fkey(C_印字) = False
+        Fkey(C_ＰＤＦ) = False
+        Fkey(C_ＣＳＶ) = False
+        Fkey(C_読込) = True
+        Fkey(C_確認) = True
+        Fkey(C_検索) = True
+        Fkey(C_実行) = False
+        Fkey(C_担当) = True
+        Fkey(C_設定) = True
+        Fkey(C_変更) = True     '定義変更
         Call subFkey_Function()
         CntFP.mcntFPstrMsg = ""
         Me.CntFP.cntsubFP_Disp(5)
