@@ -680,7 +680,7 @@ Partial Class FrmH0791QF_変更
         Me.ChkM03.Location = New System.Drawing.Point(208, 253)
         Me.ChkM03.Name = "ChkM03"
         Me.ChkM03.Size = New System.Drawing.Size(15, 14)
-        Me.ChkM03.TabIndex = C_F確定
+        Me.ChkM03.TabIndex = 12
         Me.ChkM03.Tag = "0"
         Me.ChkM03.UseVisualStyleBackColor = True
         Me.ChkM03.Visible = False

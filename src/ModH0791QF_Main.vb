@@ -16,7 +16,6 @@ Module ModH0791QF_Main
     Public Const C_ＰＤＦ As Integer = 7, C_ＣＳＶ As Integer = 8
     Public Const C_確認 As Integer = 9, C_読込 As Integer = 10, C_検索 As Integer = 11, C_実行 As Integer = 12, C_担当 As Integer = 13
     Public Const C_変更 As Integer = 21, C_設定 As Integer = 17
-    Public Const C_F確定 As Integer = 12
 
     Public gobjReadFD As OpenFileDialog
     Public gobjWriteFD As SaveFileDialog
