@@ -328,7 +328,7 @@ Module ModH0791QF_Main
         ' Declared Integer, so with Option Strict Off the stripped name is converted implicitly. A
         ' suffix that is not all digits throws and stops the loop, and later files are left in
         ' place.
-        Dim strFileNm As Integer
+        Dim intFileDate As Integer
         Dim filenameDir As String = gudt項目Data(202).strDummy
         Dim filename As String = gudt項目Data(202).strName
 
@@ -345,10 +345,10 @@ Module ModH0791QF_Main
             ' "D\OK_yyyyMMdd.csv" reduces to "yyyyMMdd". With a trailing separator, "\OK_" no
             ' longer matches and the conversion fails. Replace is also case-sensitive, so the
             ' prefix must match the case of the names GetFiles returns.
-            strFileNm = Replace(Replace(Replace(filePath, filenameDir, ""), IO.Path.DirectorySeparatorChar & filename & "_", ""), ".csv", "")
+            intFileDate = Replace(Replace(Replace(filePath, filenameDir, ""), IO.Path.DirectorySeparatorChar & filename & "_", ""), ".csv", "")
             ' yyyyMMdd numbers sort in date order, so a plain integer comparison is a date
             ' comparison.
-            If strFileNm < intDate Then
+            If intFileDate < intDate Then
                 System.IO.File.Delete(filePath)
             End If
         Next filePath
