@@ -172,7 +172,7 @@ Partial Class FrmH0791QF_変更
         Me.ChkT30 = New System.Windows.Forms.CheckBox()
         Me.ChkM29 = New System.Windows.Forms.CheckBox()
         Me.ChkT29 = New System.Windows.Forms.CheckBox()
-        Me.CheckBox28 = New System.Windows.Forms.CheckBox()
+        Me.ChkM28 = New System.Windows.Forms.CheckBox()
         Me.ChkT28 = New System.Windows.Forms.CheckBox()
         Me.ChkM27 = New System.Windows.Forms.CheckBox()
         Me.ChkT27 = New System.Windows.Forms.CheckBox()
@@ -1295,7 +1295,7 @@ Partial Class FrmH0791QF_変更
     Friend WithEvents ChkT30 As System.Windows.Forms.CheckBox
     Friend WithEvents ChkM29 As System.Windows.Forms.CheckBox
     Friend WithEvents ChkT29 As System.Windows.Forms.CheckBox
-    Friend WithEvents CheckBox28 As System.Windows.Forms.CheckBox
+    Friend WithEvents ChkM28 As System.Windows.Forms.CheckBox
     Friend WithEvents ChkT28 As System.Windows.Forms.CheckBox
     Friend WithEvents ChkM27 As System.Windows.Forms.CheckBox
     Friend WithEvents ChkT27 As System.Windows.Forms.CheckBox

@@ -21,7 +21,7 @@ Partial Public Class FrmH0791QF_変更
             glblM(intI) = Controls("lblM" & Format(intI, "00"))
             gChkT(intI) = Controls("ChkT" & Format(intI, "00"))
             gtxtC(intI) = Controls("TxtC" & Format(intI, "00"))
-            gchkM(intI) = If(intI = 28, CheckBox28, Controls("ChkM" & Format(intI, "00")))
+            gchkM(intI) = Controls("ChkM" & Format(intI, "00"))
         Next
 
         txtName.Text = gHeaderTitle
