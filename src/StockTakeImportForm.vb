@@ -2585,15 +2585,12 @@ FncCSV_Data_処理X:
         CntFP.mcntFPintPbar(1) = 0
         Call CntFP.cntsubFP_Disp(6)          'プログレスバー表示
         '★TNAT
-        Call SubData_New()
-
         gobjTNATZ.mintKaisya = gintIni会社
         gobjTNATZ.mlngTANTO = CntHP.mcntHP_NAME(8)
         gobjTNATZ.mstrPGMID = gstrPGMID
         gobjTNATZ.mintTNMTNO = gintIni端末
         gobjTNATZ.gblnUseDataTanto = True        '
 
-        gintWriteLine = 1 'New
         Call SubData_New()
         For intI = 1 To intRead_Co   '1    Head
             ' Rows with error 0 and error 1 are written. Error 1 rows get the error flag in
